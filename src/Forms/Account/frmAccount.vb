@@ -11,7 +11,7 @@ Namespace Forms.Account
 ''' </summary>
 Public Class frmAccount
 
-    Private m_Filter As New Common.Entity.SearchFilter
+    Private m_Filter As New DataPLAN_SDK.Rules.Common.Entity.SearchFilter
     ''' <summary>
     ''' Set to False only while the filter rebuilds the tree, so that the automatic first selection
     ''' does not load documents.
@@ -24,7 +24,7 @@ Public Class frmAccount
         InitializeComponent()
 
         ' Aggiungere il codice di inizializzazione dopo la chiamata a InitializeComponent().
-        Dim dt As New Common.EntityDataTable()
+        Dim dt As New DataPLAN_SDK.Data.Common.EntityDataTable()
         ' This is the only search field, so FilterChanged reads it as items(0).
         Me.srcGrid.InsertItem("Nome:", dt.NameCompleteColumn.Caption, String.Empty, xPlanToolkit.Drawing.Format.Common.Value.Text, Nothing, "", True)
     End Sub
@@ -40,9 +40,9 @@ Public Class frmAccount
 #Region "Filter people"
     Private Sub cmbPeopleEntityName_Fill()
         Try
-            Dim dt As New Common.ContabilityPeopleEntityNameDataTable
-            dt.Merge(Common.Contability.ContabilityPeopleEntityNameGetList(Common.Contability.Flow.In))
-            dt.Merge(Common.Contability.ContabilityPeopleEntityNameGetList(Common.Contability.Flow.Out))
+            Dim dt As New DataPLAN_SDK.Data.Common.ContabilityPeopleEntityNameDataTable
+            dt.Merge(DataPLAN_SDK.Rules.Common.Contability.ContabilityPeopleEntityNameGetList(DataPLAN_SDK.Rules.Common.Contability.Flow.In))
+            dt.Merge(DataPLAN_SDK.Rules.Common.Contability.ContabilityPeopleEntityNameGetList(DataPLAN_SDK.Rules.Common.Contability.Flow.Out))
 
             Me.cmbPeopleEntityName.DisplayMember = dt.EntityDescriptionColumn.Caption
             Me.cmbPeopleEntityName.ValueMember = dt.EntityNameColumn.Caption
@@ -54,7 +54,7 @@ Public Class frmAccount
             Me.ImageList1.Images.Clear()
             ' One image per combo entry, in the same order, so a combo index can serve as an image
             ' index in the tree.
-            For Each r As Common.ContabilityPeopleEntityNameRow In dt
+            For Each r As DataPLAN_SDK.Data.Common.ContabilityPeopleEntityNameRow In dt
                 Me.ImageList1.Images.Add(Image.Dialog.BytesToImg(r.Image))
             Next
             '----------------------------------------------------------------------------------------
@@ -74,9 +74,9 @@ Public Class frmAccount
         Try
             Me.tvPeople.Nodes.Clear()
 
-            Dim dt As Common.EntityDataTable = Common.Entity.EntityGetList(m_Filter, CType(cmbPeopleEntityName.SelectedValue, String), "-1")
+            Dim dt As DataPLAN_SDK.Data.Common.EntityDataTable = DataPLAN_SDK.Rules.Common.Entity.EntityGetList(m_Filter, CType(cmbPeopleEntityName.SelectedValue, String), "-1")
             Me.tvPeople.BeginUpdate()
-            For Each r As Common.EntityRow In dt.Rows
+            For Each r As DataPLAN_SDK.Data.Common.EntityRow In dt.Rows
                 ' A group node's Name is the first letter, uppercased, so Find can return the
                 ' existing group for later people with the same initial.
                 Dim key As String = Mid(r.NameComplete, 1, 1).ToUpper
@@ -134,13 +134,13 @@ Public Class frmAccount
                         '----------------------------------------------------------------------------------------------------
                         '[sostituzione di tipi documenti con tipi entità in people]
                         '----------------------------------------------------------------------------------------------------
-                        Dim dt As Common.ContabilityDocumentEntityNameDataTable = Common.Contability.ContabilityDocumentEntityNameGetList(Common.Contability.Flow.All, CType(Me.cmbPeopleEntityName.SelectedValue, String))
+                        Dim dt As DataPLAN_SDK.Data.Common.ContabilityDocumentEntityNameDataTable = DataPLAN_SDK.Rules.Common.Contability.ContabilityDocumentEntityNameGetList(DataPLAN_SDK.Rules.Common.Contability.Flow.All, CType(Me.cmbPeopleEntityName.SelectedValue, String))
                         '----------------------------------------------------------------------------------------------------
                         Me.tcDocument.TabPages.Clear()
 
-                        Dim filter As New Common.Contability.SearchFilter
+                        Dim filter As New DataPLAN_SDK.Rules.Common.Contability.SearchFilter
                         filter.IdPeople = node.Tag
-                        filter.IdFlow = CInt(Common.Contability.Flow.All)
+                        filter.IdFlow = CInt(DataPLAN_SDK.Rules.Common.Contability.Flow.All)
                         ' Covers the whole year: 2024 gives 1/1/2024 to 31/12/2024. txtYear's
                         ' range of 1900 to 9999 keeps both dates valid.
                         filter.DocumentDateFrom = New Date(CInt(Me.txtYear.Value), 1, 1)
@@ -163,7 +163,7 @@ Public Class frmAccount
                         Me.pbDocument.Maximum = dt.Rows.Count
                         Me.pbDocument.Visible = True
                         Me.lblPeople.Text = dt.Rows.Count & " tipi di documenti per " & node.Text
-                        For Each r As Common.ContabilityDocumentEntityNameRow In dt
+                        For Each r As DataPLAN_SDK.Data.Common.ContabilityDocumentEntityNameRow In dt
                             Dim p As New TabPage(r.SubEntityDescription)
                             Me.tcDocument.TabPages.Add(p)
                             p.Tag = r.EntityDescription & "/" & r.SubEntityType
@@ -191,15 +191,15 @@ Public Class frmAccount
                             tl.Text = 0
 
 
-                            For Each d As Common.ContabilityDocumentRow In t.DataSource
+                            For Each d As DataPLAN_SDK.Data.Common.ContabilityDocumentRow In t.DataSource
                                 Select Case d.IdFlow
-                                    Case Common.Contability.Flow.In
+                                    Case DataPLAN_SDK.Rules.Common.Contability.Flow.In
                                         If Not d.IsInTotalIvaNull Then
                                             tl.Text += d.InTotalIva
                                             rtbl.lblIN.Text += d.InTotalIva
                                         End If
                                         Exit Select
-                                    Case Common.Contability.Flow.Out
+                                    Case DataPLAN_SDK.Rules.Common.Contability.Flow.Out
                                         If Not d.IsOutTotalIvaNull Then
                                             tl.Text += d.OutTotalIva
                                             rtbl.lblOut.Text += d.OutTotalIva
@@ -259,7 +259,7 @@ Public Class frmAccount
                 Dim node As TreeNode = Me.tvPeople.SelectedNode
                 Dim level As Integer = node.Level
                 If level = 1 Then
-                    Common.Entity.EntityModify(CType(cmbPeopleEntityName.SelectedValue, String), -1, CType(node.Tag, Integer))
+                    DataPLAN_SDK.Rules.Common.Entity.EntityModify(CType(cmbPeopleEntityName.SelectedValue, String), -1, CType(node.Tag, Integer))
                 End If
             End If
         Catch ex As Exception
@@ -273,7 +273,7 @@ Public Class frmAccount
                 Dim node As TreeNode = Me.tvPeople.SelectedNode
                 Dim level As Integer = node.Level
                 If level = 1 Then
-                    If Common.Entity.EntityTrash(CType(cmbPeopleEntityName.SelectedValue, String), -1, CType(node.Tag, Integer)) = Windows.Forms.DialogResult.OK Then
+                    If DataPLAN_SDK.Rules.Common.Entity.EntityTrash(CType(cmbPeopleEntityName.SelectedValue, String), -1, CType(node.Tag, Integer)) = Windows.Forms.DialogResult.OK Then
                         Me.tcDocument.TabPages.Clear()
                         Me.lblPeople.Text = "Seleziona un people"
                         node.Remove()

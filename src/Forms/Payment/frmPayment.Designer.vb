@@ -1,7 +1,7 @@
 Namespace Forms.Payment
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmPayment
-    Inherits WelleVel_SDK.Forms.frmBase
+    Inherits DataPLAN_SDK.Forms.frmBase
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -50,7 +50,7 @@ Partial Class frmPayment
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
         Me.btnModifyContext = New System.Windows.Forms.ToolStripMenuItem()
         Me.btnDeleteContext = New System.Windows.Forms.ToolStripMenuItem()
-        Me.tsMain = New WelleVel_SDK.Controls.ToolStrip()
+        Me.tsMain = New DataPLAN_SDK.Controls.ToolStrip()
         Me.btnModify = New System.Windows.Forms.ToolStripButton()
         Me.btnDelete = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
@@ -61,7 +61,7 @@ Partial Class frmPayment
         Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
         Me.cmbYear = New System.Windows.Forms.ToolStripComboBox()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ssMain = New WelleVel_SDK.Controls.StatusStrip()
+        Me.ssMain = New DataPLAN_SDK.Controls.StatusStrip()
         Me.lblRowCount = New System.Windows.Forms.ToolStripStatusLabel()
         Me.btnPayment = New System.Windows.Forms.ToolStripSplitButton()
         Me.btnSmear = New System.Windows.Forms.ToolStripMenuItem()
@@ -76,7 +76,7 @@ Partial Class frmPayment
         'BindingSource
         '
         Me.BindingSource.DataMember = "ContabilityDocument"
-        Me.BindingSource.DataSource = GetType(WelleVel_SDK.Data.Common)
+        Me.BindingSource.DataSource = GetType(DataPLAN_SDK.Data.Common)
         '
         'DGW
         '
@@ -426,7 +426,7 @@ Partial Class frmPayment
     Friend WithEvents btnDelete As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents btnList As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ssMain As WelleVel_SDK.Controls.StatusStrip
+    Friend WithEvents ssMain As DataPLAN_SDK.Controls.StatusStrip
     Friend WithEvents lblRowCount As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -472,7 +472,7 @@ Partial Class frmPayment
     Friend WithEvents DGW_OutTotalIvaColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents PaymentTotalIva As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents BalanceTotalIva As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents tsMain As WelleVel_SDK.Controls.ToolStrip
+    Friend WithEvents tsMain As DataPLAN_SDK.Controls.ToolStrip
     Friend WithEvents btnSmearContext As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents btnPayment As System.Windows.Forms.ToolStripSplitButton
     Friend WithEvents btnSmear As System.Windows.Forms.ToolStripMenuItem

@@ -1,6 +1,6 @@
-Imports WelleVel_SDK.Rules.Common.Contability
-Imports WelleVel_SDK.Data.Common
-Imports zenroRioToolkit.Windows.Form
+Imports DataPLAN_SDK.Rules.Common.Contability
+Imports DataPLAN_SDK.Data.Common
+Imports xPlanToolkit.Windows.Form
 Namespace Forms.Payment
 Public Class frmPayment
     Private m_Filter As New SearchFilter
@@ -50,7 +50,7 @@ Public Class frmPayment
         For Year As Int16 = (Today.Year - 5) To (Today.Year + 5)
             cmbYear.Items.Add(Year)
         Next
-        zenroRioToolkit.Windows.ControlUtility.ComboBox.FindByText(cmbYear, Today.Year)
+        xPlanToolkit.Windows.ControlUtility.ComboBox.FindByText(cmbYear, Today.Year)
 
         ' A single search dialog is kept and reused, so filter choices persist between Requery
         ' calls.
@@ -58,7 +58,7 @@ Public Class frmPayment
     End Sub
     Private Sub frm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         'TEMPLATE: Permessi per la maschera
-        Dim Enabled As Boolean = WelleVel_SDK.Rules.Security.Common.CheckPermission(ContabilityLibrary.Rules.Setting.Common.EntityName, WelleVel_SDK.Rules.Security.Common.PermitionType.Write)
+        Dim Enabled As Boolean = DataPLAN_SDK.Rules.Security.Common.CheckPermission(ContabilityLibrary.Rules.Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Write)
         btnModify.Enabled = Enabled
         btnDelete.Enabled = Enabled
         btnModifyContext.Enabled = Enabled
@@ -153,7 +153,7 @@ Public Class frmPayment
                 Dim EntityName As String = Row.Cells(DGW_EntityNameColumn.Name).Value
                 Dim SubEntityType As Integer = Row.Cells(DGW_SubEntityTypeColumn.Name).Value
 
-                WelleVel_SDK.Rules.Common.Entity.EntityModify(EntityName, SubEntityType, CInt(Id))
+                DataPLAN_SDK.Rules.Common.Entity.EntityModify(EntityName, SubEntityType, CInt(Id))
             Next
             If Result = Windows.Forms.DialogResult.OK Then Grid_Fill(RowIndex)
 
@@ -187,7 +187,7 @@ Public Class frmPayment
                         Dim EntityName As String = Row.Cells(DGW_EntityNameColumn.Name).Value
                         Dim SubEntityType As Integer = Row.Cells(DGW_SubEntityTypeColumn.Name).Value
 
-                        WelleVel_SDK.Rules.Common.Entity.EntityDelete(EntityName, SubEntityType, CInt(Id))
+                        DataPLAN_SDK.Rules.Common.Entity.EntityDelete(EntityName, SubEntityType, CInt(Id))
                     Next
                     Grid_Fill()
                 End If
@@ -220,7 +220,7 @@ Public Class frmPayment
         m_Filter.DocumentDateTo = New DateTime(OldDateFrom.AddYears(-1).Year, 12, 31)
 
         'Aggiorno il combo
-        If zenroRioToolkit.Windows.ControlUtility.ComboBox.FindByText(cmbYear, New DateTime(OldDateFrom.AddYears(-1).Year, 12, 31).Year) = False Then
+        If xPlanToolkit.Windows.ControlUtility.ComboBox.FindByText(cmbYear, New DateTime(OldDateFrom.AddYears(-1).Year, 12, 31).Year) = False Then
             cmbYear.Items.Insert(0, New DateTime(OldDateFrom.AddYears(-1).Year, 12, 31).Year)
             cmbYear.SelectedIndex = 0
         End If
@@ -236,7 +236,7 @@ Public Class frmPayment
         m_Filter.DocumentDateTo = New DateTime(OldDateFrom.AddYears(1).Year, 12, 31)
 
         'Aggiorno il combo
-        If zenroRioToolkit.Windows.ControlUtility.ComboBox.FindByText(cmbYear, New DateTime(OldDateFrom.AddYears(1).Year, 12, 31).Year) = False Then
+        If xPlanToolkit.Windows.ControlUtility.ComboBox.FindByText(cmbYear, New DateTime(OldDateFrom.AddYears(1).Year, 12, 31).Year) = False Then
             cmbYear.Items.Add(New DateTime(OldDateFrom.AddYears(1).Year, 12, 31).Year)
             cmbYear.SelectedIndex = cmbYear.Items.Count - 1
         End If

@@ -80,7 +80,7 @@ Public Class frmPaymentSmear
                 MessageBox.Dialog.Show("Selezionare un people.", _
                                        "Errore...", _
                                        System.Windows.Forms.MessageBoxButtons.OK, _
-                                       MessageBox.Dialog.Icon.Erro)
+                                       MessageBox.Dialog.Icon.Error)
                 Me.cmbIdPeople.Focus()
                 Exit Sub
             End If
@@ -138,7 +138,7 @@ Public Class frmPaymentSmear
                 MessageBox.Dialog.Show("Importo inserito superiore al pagamento richiesto.", _
                                        "Errore...", _
                                        System.Windows.Forms.MessageBoxButtons.OK, _
-                                       MessageBox.Dialog.Icon.Erro)
+                                       MessageBox.Dialog.Icon.Error)
             Else
                 '
                 Dim Payment As Data.Payment.PaymentRow
