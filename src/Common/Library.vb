@@ -44,6 +44,19 @@ Namespace Common
             Return Nothing
         End Function
 
+        ''' <summary>
+        ''' What of this plug-in points at a record: a bank of the host ("DataPLAN_SDK"), a document of
+        ''' "DocumentLibrary", or one of this plug-in's cards.
+        ''' </summary>
+        Public Function RelationShipCheck(ByVal EntityName As String, ByVal SubEntityType As Integer, ByVal Id As Long) As DataPLAN_SDK.Data.Common.RelationShipDataTable
+            Select Case EntityName
+                Case "DataPLAN_SDK" : Return Rules.RelationShip.CheckDataPLAN_SDKLibrary(Id)
+                Case "DocumentLibrary" : Return Rules.RelationShip.CheckDocumentLibrary(Id, EntityName, SubEntityType)
+                Case Rules.Setting.Common.EntityName : Return Rules.RelationShip.CheckCard(Id)
+            End Select
+            Return Nothing
+        End Function
+
         Public Function LicenseGetNumber() As String Implements IContability.LicenseGetNumber
             Return Rules.Setup.Common.SubLibrary.LicenseGetNumber()
         End Function

@@ -115,6 +115,12 @@ Namespace DataPLAN_SDK.Rules
                 AddParameter(cmd, value)
             Next
             Using reader As IDataReader = cmd.ExecuteReader()
+                ' An untyped table without columns takes the query's own.
+                If result.Columns.Count = 0 Then
+                    For i As Integer = 0 To reader.FieldCount - 1
+                        result.Columns.Add(reader.GetName(i), GetType(Object))
+                    Next
+                End If
                 While reader.Read()
                     Dim row As DataRow = result.NewRow()
                     For i As Integer = 0 To reader.FieldCount - 1
@@ -125,7 +131,7 @@ Namespace DataPLAN_SDK.Rules
                             value = CBool(value)
                         ElseIf column.DataType Is GetType(Date) AndAlso TypeOf value Is String Then
                             value = Date.Parse(value, Globalization.CultureInfo.InvariantCulture)
-                        ElseIf column.DataType IsNot GetType(Byte()) Then
+                        ElseIf column.DataType IsNot GetType(Byte()) AndAlso column.DataType IsNot GetType(Object) Then
                             value = Convert.ChangeType(value, column.DataType, Globalization.CultureInfo.InvariantCulture)
                         End If
                         row(column) = value

@@ -1,0 +1,43 @@
+Imports System.Runtime.CompilerServices
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Every test starts as the host does: a new archive file, then the plug-in's start
+''' (Common.Library), behind which the screens and rules are reached.
+''' </summary>
+Public MustInherit Class ArchiveTest
+    Protected ReadOnly Library As ContabilityLibrary.Common.Library
+
+    Protected Sub New()
+        DataPLAN_SDK.Rules.Setting.Common.StringConnection = "Data Source=" & IO.Path.Combine(IO.Path.GetTempPath(), "contability-" & Guid.NewGuid().ToString("N") & ".db")
+        xPlanToolkit.Windows.Form.MessageBox.Dialog.Answers.Clear()
+        DataPLAN_SDK.Forms.Dialogs.Answers.Clear()
+        Library = New ContabilityLibrary.Common.Library()
+    End Sub
+
+    ''' <summary>Runs SQL on the archive, as a person would with sqlite3.</summary>
+    Protected Sub Sql(ByVal text As String)
+        Dim conn As New DataPLAN_SDK.Rules.DataAccess.CommandConnection(DataPLAN_SDK.Rules.Setting.Common.StringConnection)
+        Dim cmd As IDbCommand = conn.Connection.CreateCommand()
+        cmd.Transaction = conn.Transaction
+        cmd.CommandText = text
+        cmd.ExecuteNonQuery()
+        conn.Transaction.Commit()
+        conn.Connection.Close()
+    End Sub
+
+    Protected Function Query(ByVal text As String) As DataTable
+        Dim conn As New DataPLAN_SDK.Rules.DataAccess.CommandConnection(DataPLAN_SDK.Rules.Setting.Common.StringConnection)
+        Query = DataPLAN_SDK.Rules.DataAccess.cmdSelect(New DataTable, text, conn)
+        conn.Transaction.Commit()
+        conn.Connection.Close()
+    End Function
+
+    ''' <summary>Opens a screen as the host's menu does.</summary>
+    Protected Function Open(ByVal type As ContabilityLibrary.Rules.Document.SubEntityType) As Form
+        Open = Library.MenuItemClick(CInt(type).ToString())
+        Open.Show()
+        Application.DoEvents()
+    End Function
+End Class
