@@ -20,14 +20,15 @@ Namespace DataPLAN_SDK.Rules
                 Connection = conn
                 Execute("PRAGMA busy_timeout=5000")
                 If CLng(Scalar("SELECT COUNT(*) FROM sqlite_master WHERE type='table'")) = 0 Then CreateSchema()
-                Transaction = conn.BeginTransaction()
+                ' Deferred: an operation may read through a connection of its own while another is open.
+                Transaction = conn.BeginTransaction(True)
                 Running.Add(Me)
                 AddHandler conn.StateChange, Sub(s, e) If e.CurrentState = ConnectionState.Closed Then Running.Remove(Me)
             End Sub
 
             ' Runs every *.sql file that ships beside the assemblies (the plug-ins' and the host's).
             Private Sub CreateSchema()
-                For Each file As String In IO.Directory.GetFiles(IO.Path.GetDirectoryName(GetType(CommandConnection).Assembly.Location), "*.sql")
+                For Each file As String In IO.Directory.GetFiles(IO.Path.GetDirectoryName(New Uri(GetType(CommandConnection).Assembly.CodeBase).LocalPath), "*.sql")
                     Execute(IO.File.ReadAllText(file))
                 Next
             End Sub
