@@ -39,6 +39,27 @@ Namespace DataPLAN_SDK.Rules.Common
             Return DT
         End Function
 
+        ''' <summary>The distinct entity/sub-entity pairs of the plug-ins' documents of a flow.</summary>
+        Public Shared Function ContabilityDocumentEntityNameGetList(ByVal IdFlow As Flow, ByVal PeopleEntityName As String) As Data.Common.ContabilityDocumentEntityNameDataTable
+            Dim DT As New Data.Common.ContabilityDocumentEntityNameDataTable
+            For Each row As Data.Common.ContabilityDocumentRow In ContabilityDocumentGetList(New SearchFilter With {.IdFlow = IdFlow, .PeopleEntityName = PeopleEntityName})
+                If DT.Select("EntityName='" & row.EntityName.Replace("'", "''") & "' AND SubEntityType=" & row.SubEntityType).Length = 0 Then
+                    DT.Rows.Add(row.EntityName, row.EntityDescription, row.SubEntityType, row.SubEntityDescription)
+                End If
+            Next
+            Return DT
+        End Function
+
+        ''' <summary>The kinds of people of the host (host table People) with a flow, each with its image.</summary>
+        Public Shared Function ContabilityPeopleEntityNameGetList(ByVal IdFlow As Flow) As Data.Common.ContabilityPeopleEntityNameDataTable
+            Dim DT As Data.Common.ContabilityPeopleEntityNameDataTable = Host.Run(Nothing, Function(c) DataAccess.cmdSelect(New Data.Common.ContabilityPeopleEntityNameDataTable,
+                "SELECT DISTINCT EntityName, EntityDescription FROM People WHERE IdFlow=@p0 ORDER BY EntityDescription", c, CInt(IdFlow)))
+            For Each row As Data.Common.ContabilityPeopleEntityNameRow In DT
+                row.Image = xPlanToolkit.Drawing.Image.Dialog.BitmapToBytes(New Bitmap(16, 16), Imaging.ImageFormat.Png)
+            Next
+            Return DT
+        End Function
+
         Public Shared Sub ContabilityTotalPayment(ByVal IdDocument As Integer, ByVal EntityName As String, ByVal SubEntityType As Integer, ByVal Total As Double)
             Host.Run(Of Boolean)(Nothing, Function(c)
                                                c.Execute("INSERT OR REPLACE INTO ContabilityTotalPayment (IdDocument, EntityName, SubEntityType, TotalPayment) VALUES (@p0, @p1, @p2, @p3)",
