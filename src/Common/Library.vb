@@ -40,6 +40,7 @@ Namespace Common
 
         Public Function MenuItemClick(ByVal value As String) As Form Implements IContability.MenuItemClick
             Select Case CType(CInt(value), Rules.Document.SubEntityType)
+                Case Rules.Document.SubEntityType.FirstNote : Return New Forms.FirstNote.frmFirstNote()
             End Select
             Return Nothing
         End Function
