@@ -40,7 +40,9 @@ Namespace Common
 
         Public Function MenuItemClick(ByVal value As String) As Form Implements IContability.MenuItemClick
             Select Case CType(CInt(value), Rules.Document.SubEntityType)
+                Case Rules.Document.SubEntityType.Contability : Return New Forms.Contability.frmContability()
                 Case Rules.Document.SubEntityType.FirstNote : Return New Forms.FirstNote.frmFirstNote()
+                Case Rules.Document.SubEntityType.Account : Return New Forms.Account.frmAccount()
             End Select
             Return Nothing
         End Function
