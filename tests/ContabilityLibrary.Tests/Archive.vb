@@ -7,13 +7,23 @@ Imports System.Runtime.CompilerServices
 ''' (Common.Library), behind which the screens and rules are reached.
 ''' </summary>
 Public MustInherit Class ArchiveTest
+    Implements IDisposable
+
     Protected ReadOnly Library As ContabilityLibrary.Common.Library
+    Private ReadOnly File As String = IO.Path.Combine(IO.Path.GetTempPath(), "contability-" & Guid.NewGuid().ToString("N") & ".db")
 
     Protected Sub New()
-        DataPLAN_SDK.Rules.Setting.Common.StringConnection = "Data Source=" & IO.Path.Combine(IO.Path.GetTempPath(), "contability-" & Guid.NewGuid().ToString("N") & ".db")
+        DataPLAN_SDK.Rules.Setting.Common.StringConnection = "Data Source=" & File
         xPlanToolkit.Windows.Form.MessageBox.Dialog.Answers.Clear()
         DataPLAN_SDK.Forms.Dialogs.Answers.Clear()
         Library = New ContabilityLibrary.Common.Library()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            form.Dispose()
+        Next
+        IO.File.Delete(File)
     End Sub
 
     ''' <summary>Runs SQL on the archive, as a person would with sqlite3.</summary>
