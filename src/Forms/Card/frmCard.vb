@@ -93,7 +93,15 @@ Public Class frmCard
             Me.BindingSource.DataSource = Rules.Card.GetList(String.Empty, Nothing)
 
             'Seleziono la riga indicata
-            If Me.DGW.RowCount > 0 Then Me.DGW.Rows(Math.Min(RowIndex, Me.DGW.RowCount - 1)).Selected = True
+            If Me.DGW.RowCount > 0 Then
+
+                ' The current cell moves too (on the first visible column), so the selection is
+                ' that one row and the arrow keys start from it.
+                RowIndex = Math.Min(RowIndex, Me.DGW.RowCount - 1)
+                Me.DGW.CurrentCell = Me.DGW.Rows(RowIndex).Cells(1)
+                Me.DGW.Rows(RowIndex).Selected = True
+
+            End If
 
             'Setto i valori della statusbar
             lblRowCount.Text = "Trovati: " & Me.DGW.RowCount
