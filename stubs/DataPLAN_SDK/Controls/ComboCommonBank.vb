@@ -4,11 +4,14 @@ Namespace DataPLAN_SDK.Controls
         Inherits UserControl
 
         Private WithEvents lnkButton As New LinkLabel
-        Private cmbBank As New ComboBox
+        Private WithEvents cmbBank As New ComboBox
         ' Rows (Id, NameComplete) in the order of the combo's items; Nothing until loaded.
         Private m_Banks As DataTable
         ' Value set before the banks are loaded, applied when they are.
         Private m_PendingValue As Object
+
+        ''' <summary>Raised when another bank is selected.</summary>
+        Public Event SelectedIndexChanged(ByVal e As EventArgs)
 
         Public Sub New()
             lnkButton.Dock = DockStyle.Left
@@ -93,7 +96,13 @@ Namespace DataPLAN_SDK.Controls
             If Not Me.DesignMode AndAlso Not String.IsNullOrEmpty(DataPLAN_SDK.Rules.Setting.Common.StringConnection) Then
                 Me.LoadBanks()
                 Me.SelectedValue = m_PendingValue
+                ' Like a combo bound to the banks, it shows the first one when no known bank is set.
+                If cmbBank.SelectedIndex < 0 AndAlso cmbBank.Items.Count > 0 Then cmbBank.SelectedIndex = 0
             End If
+        End Sub
+
+        Private Sub cmbBank_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbBank.SelectedIndexChanged
+            RaiseEvent SelectedIndexChanged(e)
         End Sub
 
         Private Sub LoadBanks()
