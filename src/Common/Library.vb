@@ -42,7 +42,11 @@ Namespace Common
             Select Case CType(CInt(value), Rules.Document.SubEntityType)
                 Case Rules.Document.SubEntityType.Contability : Return New Forms.Contability.frmContability()
                 Case Rules.Document.SubEntityType.FirstNote : Return New Forms.FirstNote.frmFirstNote()
+                Case Rules.Document.SubEntityType.PaymentCash : Return New Forms.PaymentCash.frmPaymentCash(Today.Month, Today.Year, 0)
+                Case Rules.Document.SubEntityType.PaymentBank : Return New Forms.PaymentBank.frmPaymentBank(0, Today.Month, Today.Year)
+                Case Rules.Document.SubEntityType.PaymentCard : Return New Forms.PaymentCard.frmPaymentCard(0, Today.Month, Today.Year)
                 Case Rules.Document.SubEntityType.Account : Return New Forms.Account.frmAccount()
+                Case Rules.Document.SubEntityType.Card : Return New Forms.Card.frmCard()
             End Select
             Return Nothing
         End Function
