@@ -1,0 +1,66 @@
+Imports ContabilityLibrary.Rules
+Imports Flow = DataPLAN_SDK.Rules.Common.Contability.Flow
+
+Public Class MovementScreenTests
+    Inherits ArchiveTest
+
+    Private ReadOnly ThisMonth As Date = New Date(Today.Year, Today.Month, 1)
+
+    Private Sub Movement(ByVal type As Payment.PaymentType, ByVal flow As Flow, ByVal import As Double, ByVal day As Date, ByVal subEntity As Document.SubEntityType,
+                         Optional ByVal idBank As Integer = 0, Optional ByVal idCard As Integer = 0)
+        Sql("INSERT INTO Payment (IdFlow, DatePayment, IdPaymentType, Description, IdDocument, IdBank, IdCard, Import, EntityName, SubEntityType, IdPayment) VALUES (" &
+            CInt(flow) & ", '" & day.ToString("yyyy-MM-dd") & " 00:00:00', " & CInt(type) & ", 'mov', 0, " & idBank & ", " & idCard & ", " & import.ToString(Globalization.CultureInfo.InvariantCulture) & ", 'ContabilityLibrary', " & CInt(subEntity) & ", 0)")
+    End Sub
+
+    <Fact>
+    Public Sub BankScreenShowsTheFirstBankMonthWithItsBalances()
+        Sql("INSERT INTO Common_DataPLAN_Bank (NameComplete, PreviousBalance) VALUES ('A Banca', 1000), ('B Banca', 0)")
+        Movement(Payment.PaymentType.TRANSFER, Flow.In, 500, ThisMonth.AddMonths(-1), Document.SubEntityType.PaymentBank, idBank:=1)
+        Movement(Payment.PaymentType.TRANSFER, Flow.In, 200, ThisMonth, Document.SubEntityType.PaymentBank, idBank:=1)
+        Movement(Payment.PaymentType.DEBIT, Flow.Out, 50, ThisMonth, Document.SubEntityType.PaymentBank, idBank:=1)
+        Movement(Payment.PaymentType.TRANSFER, Flow.In, 9, ThisMonth, Document.SubEntityType.PaymentBank, idBank:=2)
+
+        Dim screen As ContabilityLibrary.Forms.PaymentBank.frmPaymentBank = Open(Document.SubEntityType.PaymentBank)
+        Assert.Equal(2, screen.DGW.Rows.Count)
+        Assert.Equal(FormatNumber(1500, 2), screen.lblPreviousBalance.Text)
+        Assert.Equal(FormatNumber(1650, 2), screen.lblBalance.Text)
+        Assert.Contains(-50.0, screen.DGW.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CDbl(r.Cells(screen.DGW_ImportColumn.Index).Value)))
+    End Sub
+
+    <Fact>
+    Public Sub CashScreenShowsTheMonthWithTheOpeningCash()
+        Dim opening As Double = Setting.Settings.CashPreviousBalance
+        Try
+            Setting.Settings.CashPreviousBalance = 100
+            Movement(Payment.PaymentType.CASH, Flow.In, 40, ThisMonth.AddMonths(-1), Document.SubEntityType.PaymentCash)
+            Movement(Payment.PaymentType.CASH, Flow.Out, 15, ThisMonth, Document.SubEntityType.PaymentCash)
+            Movement(Payment.PaymentType.DEPOSIT, Flow.In, 60, ThisMonth, Document.SubEntityType.PaymentCash)
+
+            Dim screen As ContabilityLibrary.Forms.PaymentCash.frmPaymentCash = Open(Document.SubEntityType.PaymentCash)
+            Assert.Equal(2, screen.DGW.Rows.Count)
+            Assert.Equal(FormatNumber(140, 2), screen.lblPreviousBalance.Text)
+            Assert.Equal(FormatNumber(185, 2), screen.lblBalance.Text)
+        Finally
+            Setting.Settings.CashPreviousBalance = opening
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CardScreenShowsTheMonthTotalAndWhetherItIsClosed()
+        Sql("INSERT INTO Common_DataPLAN_Bank (NameComplete, PreviousBalance) VALUES ('A Banca', 0)")
+        Sql("INSERT INTO Card (IdBank, CardNumber, NameComplete, BankNameComplete) VALUES (1, '4444', 'VISA', 'A Banca')")
+        Movement(Payment.PaymentType.CARD, Flow.Out, 12.5, ThisMonth, Document.SubEntityType.PaymentCard, idCard:=1)
+        Movement(Payment.PaymentType.CARD, Flow.Out, 7.5, ThisMonth.AddDays(1), Document.SubEntityType.PaymentCard, idCard:=1)
+        Movement(Payment.PaymentType.CARD, Flow.Out, 99, ThisMonth.AddMonths(-1), Document.SubEntityType.PaymentCard, idCard:=1)
+
+        Dim screen As ContabilityLibrary.Forms.PaymentCard.frmPaymentCard = Open(Document.SubEntityType.PaymentCard)
+        Assert.Equal(2, screen.DGW.Rows.Count)
+        Assert.Equal(FormatNumber(-20, 2), screen.lblTotal.Text)
+        Assert.Equal("aperto", screen.lblClosed.Text)
+        screen.Close()
+
+        Sql("INSERT INTO PaymentCard (IdCard, DateClosed, IdPayment) VALUES (1, '" & ThisMonth.AddDays(1).ToString("yyyy-MM-dd") & " 00:00:00', 0)")
+        screen = Open(Document.SubEntityType.PaymentCard)
+        Assert.Equal("mese chiuso", screen.lblClosed.Text)
+    End Sub
+End Class
