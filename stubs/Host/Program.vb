@@ -1,6 +1,6 @@
 ' Stand-in for the host program: takes the archive from its command line, hands its connection
 ' string to the SDK, loads the plug-in and lists its screens; a screen opens as an MDI child
-' only when the plug-in's licence check answers True.
+' only when the plug-in's licence check answers True; its options window shows the plug-in's page.
 Module Program
     <STAThread>
     Sub Main(ByVal args() As String)
@@ -16,6 +16,7 @@ Public Class frmHost
     Inherits Form
 
     Private WithEvents Tree As New TreeView With {.Dock = DockStyle.Left, .Width = 240}
+    Private WithEvents Options As New Button With {.Dock = DockStyle.Top, .Text = "Opzioni"}
 
     Public Sub New(ByVal plugin As ContabilityLibrary.Common.IContability)
         Text = "Host"
@@ -32,6 +33,16 @@ Public Class frmHost
         Next
         root.Expand()
         Controls.Add(Tree)
+        Controls.Add(Options)
+    End Sub
+
+    ' The host's options window holds a page of each plug-in.
+    Private Sub Options_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Options.Click
+        Dim pages As New TabControl With {.Dock = DockStyle.Fill}
+        pages.TabPages.Add(New ContabilityLibrary.Controls.TabPageOptions())
+        Dim window As New Form With {.Text = "Opzioni", .Width = 500, .Height = 300}
+        window.Controls.Add(pages)
+        window.ShowDialog(Me)
     End Sub
 
     Private Sub Tree_NodeMouseDoubleClick(ByVal sender As Object, ByVal e As TreeNodeMouseClickEventArgs) Handles Tree.NodeMouseDoubleClick
