@@ -183,8 +183,9 @@ Namespace DataPLAN_SDK.Rules
             Next
         End Sub
 
-        Public Sub cmdDelete(ByVal TableName As String, ByVal Condition As String, ByVal CommandConnection As CommandConnection)
-            CommandConnection.Execute("DELETE FROM [" & TableName & "] " & ToSQLite(Condition))
+        ''' <summary>Deletes the rows of the condition; values, if any, are its parameters @p0, @p1...</summary>
+        Public Sub cmdDelete(ByVal TableName As String, ByVal Condition As String, ByVal CommandConnection As CommandConnection, ByVal ParamArray values() As Object)
+            CommandConnection.Execute("DELETE FROM [" & TableName & "] " & ToSQLite(Condition), values)
         End Sub
     End Module
 End Namespace
