@@ -294,7 +294,8 @@ Partial Public Module DocumentExtra
 
             ' Grouping by year and IsTrashed, then filtering with HAVING, leaves at most one row:
             ' the non-trashed group of the requested year.
-            Query = "SELECT Max(" & DT.DocumentNumberColumn.Caption & ") AS MaxNumero, " & _
+            ' +0 makes the text number a number, so 10 counts as higher than 9.
+            Query = "SELECT Max(" & DT.DocumentNumberColumn.Caption & "+0) AS MaxNumero, " & _
                     " Year([" & DT.DocumentDateColumn.Caption & "]) AS Anno " & _
                     " FROM " & DT.TableName & _
                     " GROUP BY Year([" & DT.DocumentDateColumn.Caption & "])," & DT.IsTrashedColumn.Caption & " HAVING Year([" & DT.DocumentDateColumn.Caption & "])=" & year & " AND " & DT.IsTrashedColumn.Caption & "=FALSE"
