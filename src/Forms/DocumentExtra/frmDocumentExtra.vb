@@ -152,7 +152,8 @@ Public Class frmDocumentExtra
             Me.DGW.DataSource = _List
 
             'Seleziono la riga indicata
-            If Me.DGW.RowCount > 0 Then Me.DGW.Rows(RowIndex).Selected = True
+            ' The current cell moves too, so under Mono the old selection does not stay beside it.
+            If Me.DGW.RowCount > 0 Then Me.DGW.CurrentCell = Me.DGW.Rows(RowIndex).Cells(1) : Me.DGW.Rows(RowIndex).Selected = True
 
             'Setto i valori della statusbar
             lblRowCount.Text = "Trovati: " & Me.DGW.RowCount
