@@ -40,6 +40,7 @@ Namespace Common
 
         Public Function MenuItemClick(ByVal value As String) As Form Implements IContability.MenuItemClick
             Select Case CType(CInt(value), Rules.Document.SubEntityType)
+                Case Rules.Document.SubEntityType.Extra : Return New Forms.DocumentExtra.frmDocumentExtra()
                 Case Rules.Document.SubEntityType.Contability : Return New Forms.Contability.frmContability()
                 Case Rules.Document.SubEntityType.FirstNote : Return New Forms.FirstNote.frmFirstNote()
                 Case Rules.Document.SubEntityType.PaymentCash : Return New Forms.PaymentCash.frmPaymentCash(Today.Month, Today.Year, 0)
@@ -50,6 +51,61 @@ Namespace Common
             End Select
             Return Nothing
         End Function
+
+#Region "Host"
+        ' The SDK reaches these through the object handed to it at registration.
+
+        Public Function GetContability(ByVal filter As DataPLAN_SDK.Rules.Common.Contability.SearchFilter) As DataPLAN_SDK.Data.Common.ContabilityDocumentDataTable
+            Return Rules.DocumentExtra.GetContability(filter)
+        End Function
+
+        Public Function GetFirstNote(ByVal filter As DataPLAN_SDK.Rules.Common.Contability.SearchFilter) As DataPLAN_SDK.Data.Common.ContabilityFirstNoteDocumentDataTable
+            GetFirstNote = Rules.DocumentExtra.GetFirstNote(filter)
+            GetFirstNote.Merge(Rules.Payment.GetFirstNote(filter))
+        End Function
+
+        Public Function DeadlineGetList() As DataPLAN_SDK.Data.Common.DeadlineDataTable
+            Return Rules.DocumentExtra.DeadlineGetList()
+        End Function
+
+        Public Function EntityModify(ByVal SubEntityType As Integer, ByVal Id As Integer) As DialogResult
+            Select Case CType(SubEntityType, Rules.Document.SubEntityType)
+                Case Rules.Document.SubEntityType.Extra : Return Rules.DocumentExtra.ShowEntity(Id)
+                Case Rules.Document.SubEntityType.Card : Return Rules.Card.ShowEntity(Id)
+            End Select
+            Dim row As Data.Payment.PaymentRow = Rules.Payment.GetSingle(Id)(0)
+            Select Case CType(SubEntityType, Rules.Document.SubEntityType)
+                Case Rules.Document.SubEntityType.Payment
+                    ' The payments of the row's document, with the document's total.
+                    Dim filter As New DataPLAN_SDK.Rules.Common.Contability.SearchFilter With {.EntityName = row.EntityName, .SubEntityType = row.SubEntityType}
+                    Dim document As DataPLAN_SDK.Data.Common.ContabilityDocumentRow = Rules.Document.ContabilityDocumentGetList(filter).Select("Id=" & row.IdDocument)(0)
+                    Return Rules.Payment.ShowEntity(row.IdDocument, row.IdFlow, row.EntityName, row.EntityDescription, row.SubEntityType, row.SubEntityDescription,
+                                                    document.EntityInfo, document.InTotalIva + document.OutTotalIva, False)
+                Case Rules.Document.SubEntityType.PaymentBank : Return Rules.Payment.ShowEntityBank(row.IdBank, row.DatePayment.Month, row.DatePayment.Year)
+                Case Rules.Document.SubEntityType.PaymentCash : Return Rules.Payment.ShowEntityCash(row.DatePayment.Month, row.DatePayment.Year)
+                Case Rules.Document.SubEntityType.PaymentCard : Return Rules.Payment.ShowEntityCard(row.IdCard, row.DatePayment.Month, row.DatePayment.Year)
+            End Select
+            Return DialogResult.None
+        End Function
+
+        ''' <summary>The lists' "move to the bin".</summary>
+        Public Function EntityDelete(ByVal SubEntityType As Integer, ByVal Id As Integer) As DialogResult
+            Select Case CType(SubEntityType, Rules.Document.SubEntityType)
+                Case Rules.Document.SubEntityType.Extra : Rules.DocumentExtra.Trash(Id)
+                Case Rules.Document.SubEntityType.Card : Rules.Card.Delete(Id)
+                Case Else : Rules.Payment.Delete(Id)
+            End Select
+            Return DialogResult.OK
+        End Function
+
+        Public Sub EntityUnTrash(ByVal SubEntityType As Integer, ByVal Id As Integer)
+            Rules.DocumentExtra.UnTrash(Id)
+        End Sub
+
+        ''' <summary>The bin's final removal.</summary>
+        Public Sub EntityRemove(ByVal SubEntityType As Integer, ByVal Id As Integer)
+            Rules.DocumentExtra.Delete(Id)
+        End Sub
 
         ''' <summary>
         ''' What of this plug-in points at a record: a bank of the host ("DataPLAN_SDK"), a document of
@@ -63,6 +119,7 @@ Namespace Common
             End Select
             Return Nothing
         End Function
+#End Region
 
         Public Function LicenseGetNumber() As String Implements IContability.LicenseGetNumber
             Return Rules.Setup.Common.SubLibrary.LicenseGetNumber()
