@@ -43,6 +43,7 @@ Namespace Common
                 Case Rules.Document.SubEntityType.Extra : Return New Forms.DocumentExtra.frmDocumentExtra()
                 Case Rules.Document.SubEntityType.Contability : Return New Forms.Contability.frmContability()
                 Case Rules.Document.SubEntityType.FirstNote : Return New Forms.FirstNote.frmFirstNote()
+                Case Rules.Document.SubEntityType.Payment : Return New Forms.Payment.frmPayment()
                 Case Rules.Document.SubEntityType.PaymentCash : Return New Forms.PaymentCash.frmPaymentCash(Today.Month, Today.Year, 0)
                 Case Rules.Document.SubEntityType.PaymentBank : Return New Forms.PaymentBank.frmPaymentBank(0, Today.Month, Today.Year)
                 Case Rules.Document.SubEntityType.PaymentCard : Return New Forms.PaymentCard.frmPaymentCard(0, Today.Month, Today.Year)
