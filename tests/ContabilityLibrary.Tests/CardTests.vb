@@ -33,6 +33,27 @@ Public Class CardTests
     End Sub
 
     <Fact>
+    Public Sub CardScreenListsACardEnteredThroughItsForm()
+        Sql("INSERT INTO Common_DataPLAN_Bank (NameComplete, PreviousBalance) VALUES ('A Banca', 0), ('B Banca', 0)")
+        Dim screen As ContabilityLibrary.Forms.Card.frmCard = Open(Document.SubEntityType.Card)
+        Assert.Equal(0, screen.DGW.RowCount)
+
+        Dim entry As New ContabilityLibrary.Forms.Card.frmCard_Single(0)
+        entry.Show()
+        Application.DoEvents()
+        entry.txtNameComplete.Text = "VISA"
+        entry.txtNumber.Text = "4321"
+        entry.cmbBank.SelectedValue = 2
+        xPlanToolkit.Windows.Form.MessageBox.Dialog.Answers.Enqueue(DialogResult.Yes)
+        entry.btnOK.PerformClick()
+
+        screen.btnList.PerformClick()
+        Dim saved As Pay.CardRow = Card.GetList("")(0)
+        Assert.Equal({"VISA", "4321", "B Banca"}, {saved.NameComplete, saved.CardNumber, saved.BankNameComplete})
+        Assert.Equal(CLng(saved.Id), screen.Id)
+    End Sub
+
+    <Fact>
     Public Sub CardWithPaymentsIsKeptWhenTheRelationshipIsCancelled()
         Dim used As Long = Card.AddNew(NewCard("VISA", "1111", 1))
         Dim free As Long = Card.AddNew(NewCard("MASTERCARD", "2222", 1))

@@ -31,7 +31,12 @@ Public Class MovementScreenTests
     Public Sub CashScreenShowsTheMonthWithTheOpeningCash()
         Dim opening As Double = Setting.Settings.CashPreviousBalance
         Try
-            Setting.Settings.CashPreviousBalance = 100
+            ' The opening cash as the options page's window sets it.
+            Dim options As New ContabilityLibrary.Forms.PaymentCash.frmCashPreviousBalance
+            options.Show()
+            options.txtPreviousBalance.Value = 100
+            options.btnOK.PerformClick()
+            Assert.Equal(100.0, Setting.Settings.CashPreviousBalance)
             Movement(Payment.PaymentType.CASH, Flow.In, 40, ThisMonth.AddMonths(-1), Document.SubEntityType.PaymentCash)
             Movement(Payment.PaymentType.CASH, Flow.Out, 15, ThisMonth, Document.SubEntityType.PaymentCash)
             Movement(Payment.PaymentType.DEPOSIT, Flow.In, 60, ThisMonth, Document.SubEntityType.PaymentCash)
