@@ -28,6 +28,29 @@ Public Class MovementScreenTests
     End Sub
 
     <Fact>
+    Public Sub AGiroEnteredOnTheBankScreenShowsInBothBanks()
+        Sql("INSERT INTO Common_DataPLAN_Bank (NameComplete, PreviousBalance) VALUES ('A Banca', 1000), ('B Banca', 0)")
+        ' The entry the bank screen's New button opens.
+        Dim entry As New ContabilityLibrary.Forms.Payment.frmPayment_Single(0, Flow.All, "ContabilityLibrary", "Gestione contabilità", Document.SubEntityType.PaymentBank,
+                                                                             Document.GetSubEntityTypeString(Document.SubEntityType.PaymentBank), "A Banca", 0, False)
+        entry.Show()
+        Application.DoEvents()
+        entry.cmbPaymentType.SelectedValue = CShort(Payment.PaymentType.GIRO)
+        entry.cmbBank.SelectedValue = 1
+        entry.cmbBankDestination.SelectedValue = 2
+        entry.txtImport.Value = 250
+        entry.btnAdd.PerformClick()
+        Assert.Equal(2, entry.DGW.RowCount) ' both legs
+
+        Dim screen As ContabilityLibrary.Forms.PaymentBank.frmPaymentBank = Open(Document.SubEntityType.PaymentBank)
+        Assert.Equal(-250.0, CDbl(screen.DGW.Rows(0).Cells(screen.DGW_ImportColumn.Index).Value))
+        Assert.Equal(FormatNumber(750, 2), screen.lblBalance.Text)
+        screen.cmbBank.SelectedValue = 2
+        screen.btnList.PerformClick()
+        Assert.Equal(250.0, CDbl(screen.DGW.Rows(0).Cells(screen.DGW_ImportColumn.Index).Value))
+    End Sub
+
+    <Fact>
     Public Sub CashScreenShowsTheMonthWithTheOpeningCash()
         Dim opening As Double = Setting.Settings.CashPreviousBalance
         Try
