@@ -1,5 +1,6 @@
 Imports ContabilityLibrary.Rules
 Imports Flow = DataPLAN_SDK.Rules.Common.Contability.Flow
+Imports Pay = ContabilityLibrary.Data.Payment
 
 Public Class MovementScreenTests
     Inherits ArchiveTest
@@ -87,7 +88,24 @@ Public Class MovementScreenTests
         Assert.Equal("aperto", screen.lblClosed.Text)
         screen.Close()
 
-        Sql("INSERT INTO PaymentCard (IdCard, DateClosed, IdPayment) VALUES (1, '" & ThisMonth.AddDays(1).ToString("yyyy-MM-dd") & " 00:00:00', 0)")
+        ' The month closes on the 2nd, and the bank pays on the 5th; the days are remembered.
+        Dim days As Integer() = {Setting.Settings.CardCloseDay, Setting.Settings.CardPaymentBankDay}
+        Try
+            Dim closing As New ContabilityLibrary.Forms.PaymentCard.frmPaymentCardCloseMonth With {.IdCard = 1, .Month = ThisMonth.Month, .Year = ThisMonth.Year}
+            closing.Show()
+            closing.txtDateCurrentClose.Value = 2
+            closing.txtDatePaymentBank.Value = 5
+            Assert.Equal(FormatNumber(20, 2), closing.lblImport.Text)
+            xPlanToolkit.Windows.Form.MessageBox.Dialog.Answers.Enqueue(DialogResult.Yes)
+            closing.btnOK.PerformClick()
+            Assert.Equal({2, 5}, {Setting.Settings.CardCloseDay, Setting.Settings.CardPaymentBankDay})
+        Finally
+            Setting.Settings.CardCloseDay = days(0)
+            Setting.Settings.CardPaymentBankDay = days(1)
+        End Try
+        Dim bank As Pay.PaymentRow = Payment.GetListForBank(New Payment.SearchFilter With {.IdBank = "1"}).Rows(0)
+        Assert.Equal(-20.0, bank.Import)
+        Assert.Equal(New Date(ThisMonth.Year, ThisMonth.Month, 5), bank.DatePayment)
         screen = Open(Document.SubEntityType.PaymentCard)
         Assert.Equal("mese chiuso", screen.lblClosed.Text)
     End Sub
