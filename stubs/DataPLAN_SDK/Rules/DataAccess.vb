@@ -152,19 +152,22 @@ Namespace DataPLAN_SDK.Rules
         ''' the new id of the first row.</summary>
         Public Function cmdInsert(ByVal DT As DataTable, ByVal CommandConnection As CommandConnection, ByVal flag As Boolean) As Long
             Dim first As Long = 0
+            ' Where the archive numbers the Id (its key), an Id the table numbered itself is left to it too.
+            Dim archiveNumbers As Boolean = DT.Columns.Contains("Id") AndAlso DT.Columns("Id").AutoIncrement AndAlso
+                cmdSelect(New DataTable, "SELECT * FROM pragma_table_info(@p0) WHERE name='Id' AND pk=1", CommandConnection, DT.TableName).Rows.Count > 0
             For Each row As DataRow In DT.Rows
                 If row.RowState = DataRowState.Deleted Then Continue For
                 Dim cmd As IDbCommand = CommandConnection.NewCommand("")
                 Dim names As New List(Of String), values As New List(Of String)
                 For Each column As DataColumn In DT.Columns
-                    If column.Caption = "Id" AndAlso IsNewId(row(column)) Then Continue For
+                    If column.Caption = "Id" AndAlso (archiveNumbers OrElse IsNewId(row(column))) Then Continue For
                     names.Add("[" & column.Caption & "]")
                     values.Add(AddParameter(cmd, row(column)))
                 Next
                 cmd.CommandText = "INSERT INTO [" & DT.TableName & "] (" & String.Join(",", names) & ") VALUES (" & String.Join(",", values) & ")"
                 cmd.ExecuteNonQuery()
                 Dim id As Long = CLng(CommandConnection.Scalar("SELECT last_insert_rowid()"))
-                If DT.Columns.Contains("Id") AndAlso Not IsNewId(row("Id")) Then id = CLng(row("Id"))
+                If DT.Columns.Contains("Id") AndAlso Not archiveNumbers AndAlso Not IsNewId(row("Id")) Then id = CLng(row("Id"))
                 If first = 0 Then first = id
             Next
             Return first
