@@ -148,8 +148,8 @@ Namespace DataPLAN_SDK.Rules
             Return IsDBNull(value) OrElse CLng(value) <= 0
         End Function
 
-        ''' <summary>Inserts every row of DT (a null or 0 Id is numbered by the archive) and returns
-        ''' the new id of the first row.</summary>
+        ''' <summary>Inserts every row of DT (a null or 0 Id, or any Id when flag is set, is numbered by
+        ''' the archive) and returns the new id of the first row.</summary>
         Public Function cmdInsert(ByVal DT As DataTable, ByVal CommandConnection As CommandConnection, ByVal flag As Boolean) As Long
             Dim first As Long = 0
             For Each row As DataRow In DT.Rows
@@ -157,14 +157,14 @@ Namespace DataPLAN_SDK.Rules
                 Dim cmd As IDbCommand = CommandConnection.NewCommand("")
                 Dim names As New List(Of String), values As New List(Of String)
                 For Each column As DataColumn In DT.Columns
-                    If column.Caption = "Id" AndAlso IsNewId(row(column)) Then Continue For
+                    If column.Caption = "Id" AndAlso (flag OrElse IsNewId(row(column))) Then Continue For
                     names.Add("[" & column.Caption & "]")
                     values.Add(AddParameter(cmd, row(column)))
                 Next
                 cmd.CommandText = "INSERT INTO [" & DT.TableName & "] (" & String.Join(",", names) & ") VALUES (" & String.Join(",", values) & ")"
                 cmd.ExecuteNonQuery()
                 Dim id As Long = CLng(CommandConnection.Scalar("SELECT last_insert_rowid()"))
-                If DT.Columns.Contains("Id") AndAlso Not IsNewId(row("Id")) Then id = CLng(row("Id"))
+                If DT.Columns.Contains("Id") AndAlso Not flag AndAlso Not IsNewId(row("Id")) Then id = CLng(row("Id"))
                 If first = 0 Then first = id
             Next
             Return first
