@@ -93,9 +93,11 @@ Namespace DataPLAN_SDK.Rules
             Return sb.ToString()
         End Function
 
-        ' Dates are stored as 'yyyy-MM-dd HH:mm:ss', the form of xPlanToolkit.SQL.QueryFormat.DateTime.
+        ' Dates are stored as 'yyyy-MM-dd HH:mm:ss', the form of xPlanToolkit.SQL.QueryFormat.DateTime;
+        ' booleans as 1 and 0.
         Private Function ToArchive(ByVal value As Object) As Object
             If TypeOf value Is Date Then Return CDate(value).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+            If TypeOf value Is Boolean Then Return If(CBool(value), 1, 0)
             Return value
         End Function
 
@@ -148,26 +150,23 @@ Namespace DataPLAN_SDK.Rules
             Return IsDBNull(value) OrElse CLng(value) <= 0
         End Function
 
-        ''' <summary>Inserts every row of DT (a null or 0 Id is numbered by the archive) and returns
-        ''' the new id of the first row.</summary>
+        ''' <summary>Inserts every row of DT (a null or 0 Id, or any Id when flag is set, is numbered by
+        ''' the archive) and returns the new id of the first row.</summary>
         Public Function cmdInsert(ByVal DT As DataTable, ByVal CommandConnection As CommandConnection, ByVal flag As Boolean) As Long
             Dim first As Long = 0
-            ' Where the archive numbers the Id (its key), an Id the table numbered itself is left to it too.
-            Dim archiveNumbers As Boolean = DT.Columns.Contains("Id") AndAlso DT.Columns("Id").AutoIncrement AndAlso
-                cmdSelect(New DataTable, "SELECT * FROM pragma_table_info(@p0) WHERE name='Id' AND pk=1", CommandConnection, DT.TableName).Rows.Count > 0
             For Each row As DataRow In DT.Rows
                 If row.RowState = DataRowState.Deleted Then Continue For
                 Dim cmd As IDbCommand = CommandConnection.NewCommand("")
                 Dim names As New List(Of String), values As New List(Of String)
                 For Each column As DataColumn In DT.Columns
-                    If column.Caption = "Id" AndAlso (archiveNumbers OrElse IsNewId(row(column))) Then Continue For
+                    If column.Caption = "Id" AndAlso (flag OrElse IsNewId(row(column))) Then Continue For
                     names.Add("[" & column.Caption & "]")
                     values.Add(AddParameter(cmd, row(column)))
                 Next
                 cmd.CommandText = "INSERT INTO [" & DT.TableName & "] (" & String.Join(",", names) & ") VALUES (" & String.Join(",", values) & ")"
                 cmd.ExecuteNonQuery()
                 Dim id As Long = CLng(CommandConnection.Scalar("SELECT last_insert_rowid()"))
-                If DT.Columns.Contains("Id") AndAlso Not archiveNumbers AndAlso Not IsNewId(row("Id")) Then id = CLng(row("Id"))
+                If DT.Columns.Contains("Id") AndAlso Not flag AndAlso Not IsNewId(row("Id")) Then id = CLng(row("Id"))
                 If first = 0 Then first = id
             Next
             Return first
