@@ -249,4 +249,24 @@ Public Class DocumentExtraTests
         Assert.Equal(CLng(Flow.Out), DocumentExtra.GetSingle(CLng(entered.Cells(0).Value))(0).IdFlow)
         Assert.Equal("Trovati: 2", screen.lblRowCount.Text)
     End Sub
+
+    <Fact>
+    Public Sub DefaultFeaturesAreKeptAsSetInTheirWindow()
+        DefaultFeatures()
+        Dim window As New ContabilityLibrary.Forms.DocumentExtra.frmDocumentExtra_Feature_Default
+        window.Show()
+        Dim shown As DataTable = window.DGW.DataSource
+        Assert.Equal(2, shown.Rows.Count)
+        shown.Rows(0)("FeatureValue") = "blu"
+        Dim added As DataRow = shown.NewRow()
+        added("Name") = "Taglia"
+        added("TypeText") = "Valore esatto"
+        shown.Rows.Add(added)
+        window.btnOK.PerformClick()
+
+        Dim saved As Features = DataPLAN_SDK.Rules.Common.Feature_Entity_Default.GetList("ContabilityLibrary", Nothing)
+        Assert.Equal({"Colore", "Codice", "Taglia"}, saved.Rows.Cast(Of Feature)().Select(Function(r) r.Name).ToArray())
+        Assert.Equal("blu", CType(saved.Rows(0), Feature).FeatureValue)
+        Assert.Equal(1, CType(saved.Rows(2), Feature).IdType)
+    End Sub
 End Class
