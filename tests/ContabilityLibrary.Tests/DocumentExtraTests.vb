@@ -248,6 +248,11 @@ Public Class DocumentExtraTests
         Assert.Equal("giallo", DocumentExtra_Feature.GetList(CLng(entered.Cells(0).Value)).Rows(0)("FeatureValue"))
         Assert.Equal(CLng(Flow.Out), DocumentExtra.GetSingle(CLng(entered.Cells(0).Value))(0).IdFlow)
         Assert.Equal("Trovati: 2", screen.lblRowCount.Text)
+
+        ' Opened again, the document shows its history.
+        Dim again As New ContabilityLibrary.Forms.DocumentExtra.frmDocumentExtra_Single(CLng(entered.Cells(0).Value))
+        again.Show()
+        Assert.Equal("Inserimento", again.DGWHistory.Rows(0).Cells(again.ColumnHistoryAction.Index).Value)
     End Sub
 
     <Fact>

@@ -36,10 +36,16 @@ Partial Class frmDocumentExtra_Single
         Me.DGWFeature = New System.Windows.Forms.DataGridView
         Me.ColumnFeatureName = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ColumnFeatureValue = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.DGWHistory = New System.Windows.Forms.DataGridView
+        Me.ColumnHistoryDate = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.ColumnHistoryUser = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.ColumnHistoryAction = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.btnOK = New DataPLAN_SDK.Controls.Button
         Me.btnCancel = New DataPLAN_SDK.Controls.Button
         Me.Panel1 = New System.Windows.Forms.Panel
         CType(Me.DGWFeature, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DGWHistory, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -222,6 +228,54 @@ Partial Class frmDocumentExtra_Single
         Me.ColumnFeatureValue.HeaderText = "Valore"
         Me.ColumnFeatureValue.Name = "ColumnFeatureValue"
         '
+        'Label8
+        '
+        Me.Label8.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label8.AutoSize = True
+        Me.Label8.BackColor = System.Drawing.Color.Transparent
+        Me.Label8.Location = New System.Drawing.Point(12, 305)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(43, 13)
+        Me.Label8.TabIndex = 15
+        Me.Label8.Text = "Storico:"
+        '
+        'DGWHistory
+        '
+        Me.DGWHistory.AllowUserToAddRows = False
+        Me.DGWHistory.AllowUserToDeleteRows = False
+        Me.DGWHistory.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DGWHistory.AutoGenerateColumns = False
+        Me.DGWHistory.BackgroundColor = System.Drawing.Color.White
+        Me.DGWHistory.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DGWHistory.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnHistoryDate, Me.ColumnHistoryUser, Me.ColumnHistoryAction})
+        Me.DGWHistory.Location = New System.Drawing.Point(12, 321)
+        Me.DGWHistory.Name = "DGWHistory"
+        Me.DGWHistory.ReadOnly = True
+        Me.DGWHistory.RowHeadersVisible = False
+        Me.DGWHistory.Size = New System.Drawing.Size(360, 100)
+        Me.DGWHistory.TabIndex = 16
+        '
+        'ColumnHistoryDate
+        '
+        Me.ColumnHistoryDate.DataPropertyName = "HistoryDate"
+        Me.ColumnHistoryDate.HeaderText = "Data"
+        Me.ColumnHistoryDate.Name = "ColumnHistoryDate"
+        Me.ColumnHistoryDate.Width = 110
+        '
+        'ColumnHistoryUser
+        '
+        Me.ColumnHistoryUser.DataPropertyName = "HistoryUser"
+        Me.ColumnHistoryUser.HeaderText = "Utente"
+        Me.ColumnHistoryUser.Name = "ColumnHistoryUser"
+        '
+        'ColumnHistoryAction
+        '
+        Me.ColumnHistoryAction.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.ColumnHistoryAction.DataPropertyName = "HistoryAction"
+        Me.ColumnHistoryAction.HeaderText = "Azione"
+        Me.ColumnHistoryAction.Name = "ColumnHistoryAction"
+        '
         'btnOK
         '
         Me.btnOK.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -255,7 +309,7 @@ Partial Class frmDocumentExtra_Single
         Me.Panel1.Controls.Add(Me.btnOK)
         Me.Panel1.Controls.Add(Me.btnCancel)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.Panel1.Location = New System.Drawing.Point(0, 305)
+        Me.Panel1.Location = New System.Drawing.Point(0, 431)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(384, 30)
         Me.Panel1.TabIndex = 14
@@ -267,7 +321,9 @@ Partial Class frmDocumentExtra_Single
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Lavender
         Me.CancelButton = Me.btnCancel
-        Me.ClientSize = New System.Drawing.Size(384, 335)
+        Me.ClientSize = New System.Drawing.Size(384, 461)
+        Me.Controls.Add(Me.DGWHistory)
+        Me.Controls.Add(Me.Label8)
         Me.Controls.Add(Me.DGWFeature)
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.txtTotal)
@@ -292,6 +348,7 @@ Partial Class frmDocumentExtra_Single
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Documento extra"
         CType(Me.DGWFeature, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DGWHistory, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel1.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
@@ -313,6 +370,11 @@ Partial Class frmDocumentExtra_Single
     Friend WithEvents DGWFeature As System.Windows.Forms.DataGridView
     Friend WithEvents ColumnFeatureName As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColumnFeatureValue As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents DGWHistory As System.Windows.Forms.DataGridView
+    Friend WithEvents ColumnHistoryDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnHistoryUser As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnHistoryAction As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents btnOK As DataPLAN_SDK.Controls.Button
     Friend WithEvents btnCancel As DataPLAN_SDK.Controls.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel

@@ -104,6 +104,9 @@ Public Class frmDocumentExtra_Single
             End If
         Next
 
+        ' The document's history: one row per write, change, bin and restore.
+        DGWHistory.DataSource = Rules.DocumentExtra.GetHistoryList(m_Id)
+
     End Sub
 
 #End Region
