@@ -19,10 +19,6 @@ Namespace DataPLAN_SDK.Data
         Protected Overrides Function GetRowType() As Type
             Return GetType(TRow)
         End Function
-
-        Public Function Col(ByVal name As String) As DataColumn
-            Return Columns(name)
-        End Function
     End Class
 
     Public Class TypedRow
@@ -31,9 +27,5 @@ Namespace DataPLAN_SDK.Data
         Protected Friend Sub New(ByVal builder As DataRowBuilder)
             MyBase.New(builder)
         End Sub
-
-        Protected Function GetValue(Of T)(ByVal name As String) As T
-            Return CType(Me(name), T)
-        End Function
     End Class
 End Namespace
