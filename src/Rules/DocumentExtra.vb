@@ -553,13 +553,13 @@ Partial Public Module DocumentExtra
                                 ' wildcard. With an empty FeatureValue this becomes Like '**', so
                                 ' the document still needs a row for that feature to stay in the
                                 ' list.
-                                Condition = DT_Feature.FeatureValueColumn.Caption & " Like '*" & DR_Search.FeatureValue & "*'"
+                                Condition = DT_Feature.FeatureValueColumn.Caption & " Like '*" & DR_Search.FeatureValue.Replace("'", "''") & "*'"
 
                             Case Else
                                 ' For the other types, an empty value adds no check for that
                                 ' feature.
                                 If DR_Search.FeatureValue <> String.Empty Then
-                                    Condition = DT_Feature.FeatureValueColumn.Caption & "='" & DR_Search.FeatureValue & "'"
+                                    Condition = DT_Feature.FeatureValueColumn.Caption & "='" & DR_Search.FeatureValue.Replace("'", "''") & "'"
                                 Else
                                     Condition = String.Empty
                                 End If

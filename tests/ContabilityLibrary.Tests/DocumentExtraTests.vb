@@ -125,7 +125,7 @@ Public Class DocumentExtraTests
         DefaultFeatures()
         Dim first As Long = Add("12", New Date(2026, 5, 1), "ROSSI MARIO", Flow.In, 10, "rosso scuro", "A1")
         Dim second As Long = Add("3", New Date(2026, 5, 2), "BIANCHI", Flow.Out, 20, "verde", "A1")
-        Dim third As Long = Add("4", New Date(2025, 5, 3), "ROSSINI", Flow.Out, 30, "rosa", "B2")
+        Dim third As Long = Add("4", New Date(2025, 5, 3), "ROSSINI", Flow.Out, 30, "rosa d'oro", "B'2")
 
         Dim list As Func(Of DocumentExtra.SearchFilter, Long()) = Function(f) Ids(DocumentExtra.GetList(f))
         Assert.Equal({first}, list(New DocumentExtra.SearchFilter With {.DocumentNumber = "12"}))
@@ -144,6 +144,10 @@ Public Class DocumentExtraTests
         Assert.Equal({first, second}, list(byFeature))
         byFeature.Feature.Rows(0)("FeatureValue") = "verde"
         Assert.Equal({second}, list(byFeature))
+        ' A value with an apostrophe, in either kind of feature.
+        byFeature.Feature.Rows(0)("FeatureValue") = "d'oro"
+        byFeature.Feature.Rows(1)("FeatureValue") = "B'2"
+        Assert.Equal({third}, list(byFeature))
     End Sub
 
     <Fact>
@@ -233,7 +237,7 @@ Public Class DocumentExtraTests
         Assert.Equal("5", form.txtNumber.Text)
         form.txtPeople.Text = "VERDI"
         form.cmbFlow.SelectedIndex = 1
-        form.txtTotal.Value = 75
+        form.txtTotal.Value = 1234567.89
         form.DGWFeature.Rows(0).Cells(form.ColumnFeatureValue.Index).Value = "giallo"
         xPlanToolkit.Windows.Form.MessageBox.Dialog.Answers.Enqueue(DialogResult.Yes)
         form.btnOK.PerformClick()
@@ -244,7 +248,7 @@ Public Class DocumentExtraTests
         Assert.Equal(2, rows.Length)
         Assert.Equal({"4", "5"}, rows.Select(Function(r) CStr(r.Cells(screen.DocumentNumber.Index).Value)).OrderBy(Function(n) n).ToArray())
         Dim entered As DataGridViewRow = rows.Single(Function(r) CStr(r.Cells(screen.PeopleName.Index).Value) = "VERDI")
-        Assert.Equal(75.0, CDbl(entered.Cells(screen.TotalIva.Index).Value))
+        Assert.Equal(1234567.89, CDbl(entered.Cells(screen.TotalIva.Index).Value))
         Assert.Equal("giallo", DocumentExtra_Feature.GetList(CLng(entered.Cells(0).Value)).Rows(0)("FeatureValue"))
         Assert.Equal(CLng(Flow.Out), DocumentExtra.GetSingle(CLng(entered.Cells(0).Value))(0).IdFlow)
         Assert.Equal("Trovati: 2", screen.lblRowCount.Text)
@@ -253,6 +257,10 @@ Public Class DocumentExtraTests
         Dim again As New ContabilityLibrary.Forms.DocumentExtra.frmDocumentExtra_Single(CLng(entered.Cells(0).Value))
         again.Show()
         Assert.Equal("Inserimento", again.DGWHistory.Rows(0).Cells(again.ColumnHistoryAction.Index).Value)
+        ' OK without a change keeps the amount to the cent.
+        xPlanToolkit.Windows.Form.MessageBox.Dialog.Answers.Enqueue(DialogResult.Yes)
+        again.btnOK.PerformClick()
+        Assert.Equal(1234567.89, DocumentExtra.GetSingle(CLng(entered.Cells(0).Value))(0).TotalIva)
     End Sub
 
     <Fact>
