@@ -44,6 +44,24 @@ Public MustInherit Class ArchiveTest
         conn.Connection.Close()
     End Function
 
+    ''' <summary>Answers the next modal window of type T from inside its modal loop, once it shows.
+    ''' A failed answer cancels the window, so that the test fails on its checks and does not wait.</summary>
+    Protected Shared Sub WhenShown(Of T As Form)(ByVal answer As Action(Of T))
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim shown As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                   If shown Is Nothing Then Exit Sub
+                                   timer.Dispose()
+                                   Try
+                                       answer(shown)
+                                   Catch
+                                   Finally
+                                       If shown.DialogResult = DialogResult.None Then shown.DialogResult = DialogResult.Cancel
+                                   End Try
+                               End Sub
+        timer.Start()
+    End Sub
+
     ''' <summary>Opens a screen as the host's menu does.</summary>
     Protected Function Open(ByVal type As ContabilityLibrary.Rules.Document.SubEntityType) As Form
         Open = Library.MenuItemClick(CInt(type).ToString())

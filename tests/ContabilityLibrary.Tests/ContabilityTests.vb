@@ -66,6 +66,17 @@ Public Class ContabilityTests
         screen.btnYearNext.PerformClick()
         Assert.Equal(2, screen.DGW.Rows.Count)
         Assert.Equal("Entrate: " & FormatNumber(1000, 2), screen.lblInTotal.Text)
+
+        ' F2 on the sale, saved with a new total: the list and the totals show it at once.
+        screen.DGW.ClearSelection()
+        screen.DGW.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CLng(r.Cells(0).Value) = sale).Selected = True
+        WhenShown(Of ContabilityLibrary.Forms.DocumentExtra.frmDocumentExtra_Single)(Sub(f)
+                                                                                      f.txtTotal.Value = 1200
+                                                                                      xPlanToolkit.Windows.Form.MessageBox.Dialog.Answers.Enqueue(DialogResult.Yes)
+                                                                                      f.btnOK.PerformClick()
+                                                                                  End Sub)
+        screen.btnModify.PerformClick()
+        Assert.Equal("Entrate: " & FormatNumber(1200, 2), screen.lblInTotal.Text)
     End Sub
 
     <Fact>
@@ -89,35 +100,47 @@ Public Class ContabilityTests
     <Fact>
     Public Sub SmearPaysTheOpenDocumentsInOrderAndRefusesMoreThanTheyOwe()
         Sql("INSERT INTO People (EntityName, EntityDescription, IdFlow, NameComplete, IsTrashed) VALUES ('Customer', 'Clienti', 1, 'Rossi Mario', 0)")
-        Dim first As Long = Extra(1, New Date(Today.Year, 1, 10), Flow.In, 100)
-        Dim second As Long = Extra(2, New Date(Today.Year, 2, 10), Flow.In, 80)
-        Dim paid As Long = Extra(3, New Date(Today.Year, 3, 10), Flow.In, 30)
-        Extra(4, New Date(Today.Year, 1, 5), Flow.Out, 70)
-        Pays(paid, Flow.In, 30)
+        Dim first As Long = Extra(1, New Date(Today.Year, 1, 10), Flow.In, 40)
+        Dim second As Long = Extra(2, New Date(Today.Year, 2, 10), Flow.In, 60)
+        Extra(3, New Date(Today.Year, 1, 5), Flow.Out, 70)
 
         Dim smear As New ContabilityLibrary.Forms.Payment.frmPaymentSmear()
         smear.Show()
+        ' No person chosen yet: nothing is loaded.
+        xPlanToolkit.Windows.Form.MessageBox.Dialog.Answers.Enqueue(DialogResult.OK)
+        smear.btnLoad.PerformClick()
+        Assert.Equal("Selezionare un people.", xPlanToolkit.Windows.Form.MessageBox.Dialog.LastText)
+        Assert.Equal(0, smear.DGW.Rows.Count)
+
         smear.cmbFlow.SelectedIndex = 0
         Assert.Equal("Rossi Mario", smear.cmbIdPeople.Text)
         smear.btnLoad.PerformClick()
-        ' The paid document and the other flow's are left out.
+        ' The other flow's document is left out.
         Assert.Equal(2, smear.DGW.Rows.Count)
-        Assert.Equal(FormatNumber(180, 2), smear.lblBalance.Text)
+        Assert.Equal(FormatNumber(100, 2), smear.lblBalance.Text)
 
         xPlanToolkit.Windows.Form.MessageBox.Dialog.Answers.Enqueue(DialogResult.OK)
         smear.txtImport.Value = 200
         smear.btnOK.PerformClick()
         Assert.Contains("superiore", xPlanToolkit.Windows.Form.MessageBox.Dialog.LastText)
-        Assert.Equal(1, Query("SELECT COUNT(*) FROM Payment").Rows(0)(0))
+        Assert.Equal(0, Query("SELECT COUNT(*) FROM Payment").Rows(0)(0))
 
-        ' An answer held for an error, so that a failure can't wait on a dialog.
+        ' The archive's first payments. An answer held for an error, so that a failure can't wait on a dialog.
         xPlanToolkit.Windows.Form.MessageBox.Dialog.Answers.Enqueue(DialogResult.OK)
-        smear.txtImport.Value = 150
+        smear.txtImport.Value = 70
         smear.btnOK.PerformClick()
-        Dim written As DataTable = Query("SELECT IdDocument, Import FROM Payment WHERE IdDocument<>" & paid & " ORDER BY Id")
+        Dim written As DataTable = Query("SELECT IdDocument, Import FROM Payment ORDER BY Id")
         Assert.Equal({CDbl(first), CDbl(second)}, written.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(0))).ToArray())
-        Assert.Equal({100.0, 50.0}, written.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(1))).ToArray())
+        Assert.Equal({40.0, 30.0}, written.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(1))).ToArray())
         Assert.True(smear.IsDisposed)
+
+        ' A paid document is left out of the next load.
+        smear = New ContabilityLibrary.Forms.Payment.frmPaymentSmear()
+        smear.Show()
+        smear.cmbFlow.SelectedIndex = 0
+        smear.btnLoad.PerformClick()
+        Assert.Equal(second, CLng(smear.DGW.Rows.Cast(Of DataGridViewRow)().Single().Cells(0).Value))
+        Assert.Equal(FormatNumber(30, 2), smear.lblBalance.Text)
     End Sub
 
     <Fact>

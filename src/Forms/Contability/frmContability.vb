@@ -212,7 +212,7 @@ Public Class frmContability
                     Dim Id As Long = CLng(row.Cells(0).Value)
                     Dim entityName As String = CStr(row.Cells(Me.DGW_EntityNameColumn.Name).Value)
                     Dim subEntityType As Integer = CInt(row.Cells(Me.DGW_SubEntityTypeColumn.Name).Value)
-                    DataPLAN_SDK.Rules.Common.Entity.EntityModify(entityName, subEntityType, CInt(Id))
+                    res = DataPLAN_SDK.Rules.Common.Entity.EntityModify(entityName, subEntityType, CInt(Id))
                 Next
 
 

@@ -170,7 +170,7 @@ Public Class frmFirstNote
                     Dim entityName As String = r.Cells(DGW_EntityNameColumn.Name).Value
                     Dim subEntityType As Integer = r.Cells(DGW_SubEntityTypeColumn.Name).Value
 
-                    DataPLAN_SDK.Rules.Common.Entity.EntityModify(entityName, subEntityType, CInt(id))
+                    result = DataPLAN_SDK.Rules.Common.Entity.EntityModify(entityName, subEntityType, CInt(id))
                 Next
                 If result = DialogResult.OK Then Grid_Fill(rowSavedIndex)
             End If

@@ -147,13 +147,13 @@ Public Class frmPayment
             Result = Windows.Forms.DialogResult.None
 
             ' Each selected row opens its own editor through EntityModify, using the row's own
-            ' entity name and subtype. Result is never set inside this loop, so it stays None.
+            ' entity name and subtype; Result keeps the last editor's answer.
             For Each Row As DataGridViewRow In DGW.SelectedRows
                 Dim Id As Long = Row.Cells(0).Value
                 Dim EntityName As String = Row.Cells(DGW_EntityNameColumn.Name).Value
                 Dim SubEntityType As Integer = Row.Cells(DGW_SubEntityTypeColumn.Name).Value
 
-                DataPLAN_SDK.Rules.Common.Entity.EntityModify(EntityName, SubEntityType, CInt(Id))
+                Result = DataPLAN_SDK.Rules.Common.Entity.EntityModify(EntityName, SubEntityType, CInt(Id))
             Next
             If Result = Windows.Forms.DialogResult.OK Then Grid_Fill(RowIndex)
 
