@@ -103,7 +103,6 @@ Partial Class frmPaymentSmear
         Me.cmbIdPeople.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbIdPeople.Enabled = False
         Me.cmbIdPeople.FormattingEnabled = True
-        Me.cmbIdPeople.Items.AddRange(New Object() {"Entrata", "Uscita"})
         Me.cmbIdPeople.Location = New System.Drawing.Point(370, 9)
         Me.cmbIdPeople.Name = "cmbIdPeople"
         Me.cmbIdPeople.Size = New System.Drawing.Size(346, 21)

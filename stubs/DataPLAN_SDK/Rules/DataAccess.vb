@@ -151,9 +151,10 @@ Namespace DataPLAN_SDK.Rules
         End Function
 
         ''' <summary>Inserts every row of DT (a null or 0 Id, or any Id when flag is set, is numbered by
-        ''' the archive) and returns the new id of the first row.</summary>
+        ''' the archive) and returns the id of the last row it inserted, as the archive's identity
+        ''' gives it after the inserts.</summary>
         Public Function cmdInsert(ByVal DT As DataTable, ByVal CommandConnection As CommandConnection, ByVal flag As Boolean) As Long
-            Dim first As Long = 0
+            Dim last As Long = 0
             For Each row As DataRow In DT.Rows
                 If row.RowState = DataRowState.Deleted Then Continue For
                 Dim cmd As IDbCommand = CommandConnection.NewCommand("")
@@ -167,9 +168,9 @@ Namespace DataPLAN_SDK.Rules
                 cmd.ExecuteNonQuery()
                 Dim id As Long = CLng(CommandConnection.Scalar("SELECT last_insert_rowid()"))
                 If DT.Columns.Contains("Id") AndAlso Not flag AndAlso Not IsNewId(row("Id")) Then id = CLng(row("Id"))
-                If first = 0 Then first = id
+                last = id
             Next
-            Return first
+            Return last
         End Function
 
         ''' <summary>Updates each row of DT by its Id.</summary>
