@@ -13,6 +13,12 @@ Public Class MovementScreenTests
             CInt(flow) & ", '" & day.ToString("yyyy-MM-dd") & " 00:00:00', " & CInt(type) & ", 'mov', 0, " & idBank & ", " & idCard & ", " & import.ToString(Globalization.CultureInfo.InvariantCulture) & ", 'ContabilityLibrary', " & CInt(subEntity) & ", 0)")
     End Sub
 
+    ''' <summary>What the first note shows of the movements, in a column.</summary>
+    Private Shared Function FirstNote(ByVal column As String) As Double()
+        Return Payment.GetFirstNote(New DataPLAN_SDK.Rules.Common.Contability.SearchFilter).Rows.Cast(Of DataRow)().
+            Where(Function(r) Not IsDBNull(r(column))).Select(Function(r) CDbl(r(column))).ToArray()
+    End Function
+
     <Fact>
     Public Sub BankScreenShowsTheFirstBankMonthWithItsBalances()
         Sql("INSERT INTO Common_DataPLAN_Bank (NameComplete, PreviousBalance) VALUES ('A Banca', 1000), ('B Banca', 0)")
@@ -36,16 +42,24 @@ Public Class MovementScreenTests
                                                                              Document.GetSubEntityTypeString(Document.SubEntityType.PaymentBank), "A Banca", 0, False)
         entry.Show()
         Application.DoEvents()
+        ' A transfer goes out, whatever flow a deposit left in the entry.
+        entry.cmbPaymentType.SelectedValue = CShort(Payment.PaymentType.DEPOSIT)
+        entry.cmbPaymentType.SelectedValue = CShort(Payment.PaymentType.TRANSFER)
+        Assert.False(entry.cmbFlow.Enabled)
+        entry.cmbBank.SelectedValue = 1
+        entry.txtImport.Value = 70
+        entry.btnAdd.PerformClick()
+        Assert.Equal({70.0}, FirstNote("OutCashOut"))
         entry.cmbPaymentType.SelectedValue = CShort(Payment.PaymentType.GIRO)
         entry.cmbBank.SelectedValue = 1
         entry.cmbBankDestination.SelectedValue = 2
         entry.txtImport.Value = 250
         entry.btnAdd.PerformClick()
-        Assert.Equal(2, entry.DGW.RowCount) ' both legs
+        Assert.Equal(3, entry.DGW.RowCount) ' the transfer and both legs of the giro
 
         Dim screen As ContabilityLibrary.Forms.PaymentBank.frmPaymentBank = Open(Document.SubEntityType.PaymentBank)
-        Assert.Equal(-250.0, CDbl(screen.DGW.Rows(0).Cells(screen.DGW_ImportColumn.Index).Value))
-        Assert.Equal(FormatNumber(750, 2), screen.lblBalance.Text)
+        Assert.Contains(-250.0, screen.DGW.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CDbl(r.Cells(screen.DGW_ImportColumn.Index).Value)))
+        Assert.Equal(FormatNumber(680, 2), screen.lblBalance.Text)
         screen.cmbBank.SelectedValue = 2
         screen.btnList.PerformClick()
         Assert.Equal(250.0, CDbl(screen.DGW.Rows(0).Cells(screen.DGW_ImportColumn.Index).Value))
@@ -58,17 +72,35 @@ Public Class MovementScreenTests
             ' The opening cash as the options page's window sets it.
             Dim options As New ContabilityLibrary.Forms.PaymentCash.frmCashPreviousBalance
             options.Show()
-            options.txtPreviousBalance.Value = 100
+            options.txtPreviousBalance.Value = 150.75
             options.btnOK.PerformClick()
-            Assert.Equal(100.0, Setting.Settings.CashPreviousBalance)
-            Movement(Payment.PaymentType.CASH, Flow.In, 40, ThisMonth.AddMonths(-1), Document.SubEntityType.PaymentCash)
-            Movement(Payment.PaymentType.CASH, Flow.Out, 15, ThisMonth, Document.SubEntityType.PaymentCash)
-            Movement(Payment.PaymentType.DEPOSIT, Flow.In, 60, ThisMonth, Document.SubEntityType.PaymentCash)
+            Assert.Equal(150.75, Setting.Settings.CashPreviousBalance)
+            Dim before As Date = ThisMonth.AddMonths(-1)
+            Movement(Payment.PaymentType.CASH, Flow.In, 400, before, Document.SubEntityType.PaymentCash)
+            Movement(Payment.PaymentType.CASH, Flow.Out, 90, before, Document.SubEntityType.PaymentCash)
+            Movement(Payment.PaymentType.CHECK, Flow.In, 250, before, Document.SubEntityType.PaymentCash)
+            Movement(Payment.PaymentType.DEPOSIT, Flow.In, 100, before, Document.SubEntityType.PaymentBank, idBank:=1)
 
+            ' A check entered through the cash screen's entry comes in, whatever flow cash left there.
+            Dim entry As New ContabilityLibrary.Forms.Payment.frmPayment_Single(0, Flow.All, "ContabilityLibrary", "Gestione contabilità", Document.SubEntityType.PaymentCash,
+                                                                                 Document.GetSubEntityTypeString(Document.SubEntityType.PaymentCash), "", 0, False)
+            entry.Show()
+            entry.cmbPaymentType.SelectedValue = CShort(Payment.PaymentType.CASH)
+            entry.cmbFlow.SelectedIndex = 1
+            entry.cmbPaymentType.SelectedValue = CShort(Payment.PaymentType.CHECK)
+            entry.txtImport.Value = 20
+            entry.btnAdd.PerformClick()
+            Assert.Contains(20.0, FirstNote("InCash"))
+
+            ' One month's balance after is the next month's balance before; the deposit is listed, not counted.
             Dim screen As ContabilityLibrary.Forms.PaymentCash.frmPaymentCash = Open(Document.SubEntityType.PaymentCash)
-            Assert.Equal(2, screen.DGW.Rows.Count)
-            Assert.Equal(FormatNumber(140, 2), screen.lblPreviousBalance.Text)
-            Assert.Equal(FormatNumber(185, 2), screen.lblBalance.Text)
+            Assert.Equal(1, screen.DGW.Rows.Count)
+            Assert.Equal(FormatNumber(710.75, 2), screen.lblPreviousBalance.Text)
+            Assert.Equal(FormatNumber(730.75, 2), screen.lblBalance.Text)
+            screen.btnMonthPrevious.PerformClick()
+            Assert.Equal(4, screen.DGW.Rows.Count)
+            Assert.Equal(FormatNumber(150.75, 2), screen.lblPreviousBalance.Text)
+            Assert.Equal(FormatNumber(710.75, 2), screen.lblBalance.Text)
         Finally
             Setting.Settings.CashPreviousBalance = opening
         End Try

@@ -438,13 +438,14 @@ Public Class frmPayment_Single
                         enableCard = True
                 End Select
 
-                ' A deposit comes in; a levy, an emission, a debit, a giro (its first leg) or a
-                ' card expense goes out; a transfer, cash or a check may go either way.
+                ' As the first note places them: a deposit or a check comes in; a transfer, a levy,
+                ' an emission, a debit, a giro (its first leg) or a card expense goes out; cash may
+                ' go either way.
                 Select Case type
-                    Case Rules.Payment.PaymentType.DEPOSIT
+                    Case Rules.Payment.PaymentType.DEPOSIT, Rules.Payment.PaymentType.CHECK
                         cmbFlow.SelectedIndex = 0
                         cmbFlow.Enabled = False
-                    Case Rules.Payment.PaymentType.LEVY, Rules.Payment.PaymentType.EMISSION, _
+                    Case Rules.Payment.PaymentType.TRANSFER, Rules.Payment.PaymentType.LEVY, Rules.Payment.PaymentType.EMISSION, _
                          Rules.Payment.PaymentType.DEBIT, Rules.Payment.PaymentType.GIRO, _
                          Rules.Payment.PaymentType.BANCOMAT, Rules.Payment.PaymentType.CARD
                         cmbFlow.SelectedIndex = 1

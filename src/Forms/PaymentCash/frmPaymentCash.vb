@@ -61,7 +61,7 @@ Public Class frmPaymentCash
 
     ''' <summary>
     ''' The month's movements of the cash desk, the balance before the month (with the opening
-    ''' cash) and, adding the movements, after it.
+    ''' cash) and, adding the movements it counts (deposits are listed, not counted), after it.
     ''' </summary>
     Private Sub Grid_Fill(Optional ByVal RowIndex As Integer = 0)
         Try
@@ -76,7 +76,7 @@ Public Class frmPaymentCash
 
             Dim balance As Double = previousBalance
             For Each dr As Data.Payment.PaymentRow In dt
-                balance += dr.Import
+                If dr.IdPaymentType <> Rules.Payment.PaymentType.DEPOSIT Then balance += dr.Import
             Next
             lblPreviousBalance.Text = FormatNumber(previousBalance, 2)
             lblBalance.Text = FormatNumber(balance, 2)
