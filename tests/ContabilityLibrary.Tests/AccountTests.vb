@@ -58,6 +58,10 @@ Public Class AccountTests
         Assert.Equal({"Riepilogo", Document.GetSubEntityTypeString(Document.SubEntityType.Extra)},
                      screen.tcDocument.TabPages.Cast(Of TabPage)().Select(Function(p) p.Text).ToArray())
         Assert.Equal(2, screen.tcDocument.TabPages(1).Controls.OfType(Of AccountDataGrid)().Single().DGW.Rows.Count)
+        ' The summary is the tab selected and the page shown.
+        Assert.Same(screen.tcDocument.TabPages(0), screen.tcDocument.SelectedTab)
+        Assert.True(screen.tcDocument.TabPages(0).Visible)
+        Assert.False(screen.tcDocument.TabPages(1).Visible)
         Dim totals As AccountTabPageTotalField = Summary(screen)
         Assert.Equal(FormatNumber(1000, 2), totals.lblIN.Text)
         Assert.Equal(FormatNumber(400, 2), totals.lblOut.Text)

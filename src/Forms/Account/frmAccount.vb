@@ -234,9 +234,11 @@ Public Class frmAccount
                         rtbl.lblBalance.Text = FormatNumber(rtbl.lblBalance.Text, 2)
 
                         ' The summary tab is added last, once every total is complete, and put at
-                        ' index 0 so it shows first.
+                        ' index 0 so it shows first: the selection moves off index 0 and back, as
+                        ' the page shown follows only a change of the selected index.
                         Me.tcDocument.TabPages.Insert(0, rtp)
 
+                        Me.tcDocument.SelectedIndex = 1
                         Me.tcDocument.SelectedIndex = 0
 
                         Me.tvPeople.Focus()
