@@ -76,7 +76,7 @@ Public Class ComboCard
                 cmb.DataSource = obj
             End If
         Catch ex As Exception
-
+            xPlanToolkit.Windows.Form.MessageBox.Dialog.Show(ex)
         End Try
     End Sub
 
@@ -101,6 +101,7 @@ Public Class ComboCard
                     cmb_Fill()
                     xPlanToolkit.Windows.ControlUtility.ComboBox.FindByValue(cmb, .Id)
                 End If
+                .Dispose()
             End With
         Catch ex As Exception
             xPlanToolkit.Windows.Form.MessageBox.Dialog.Show(ex)

@@ -50,6 +50,7 @@ Public Class TabPageOptions
         ' The dialog result is ignored because nothing on this page reads the card list.
         With New Forms.Card.frmCard
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 #End Region
@@ -72,6 +73,7 @@ Public Class TabPageOptions
         With New Forms.PaymentCash.frmCashPreviousBalance
 
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 #End Region

@@ -241,6 +241,7 @@ Public Module Card
     Friend Function ShowEntity(Optional ByVal id As Integer = 0) As DialogResult
         Dim Form As New Forms.Card.frmCard_Single(id)
         ShowEntity = Form.ShowDialog
+        Form.Dispose()
         Form = Nothing
     End Function
 

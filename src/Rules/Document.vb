@@ -87,10 +87,9 @@ Public Module Document
         Dim DT As New DataPLAN_SDK.Data.Common.ContabilityDocumentDataTable
 
         Try
-            ' On any exception the empty table created above is returned instead.
             DT = DataPLAN_SDK.Rules.Common.Contability.ContabilityDocumentGetList(Filter)
         Catch ex As Exception
-
+            Throw ex
         End Try
 
         Return DT

@@ -550,10 +550,12 @@ Partial Public Module DocumentExtra
                         Select Case DR_Search.IdType
                             Case 5 '5='Contiene'--> Testo
                                 ' This uses DataTable.Select filter syntax, where * is the
-                                ' wildcard. With an empty FeatureValue this becomes Like '**', so
-                                ' the document still needs a row for that feature to stay in the
-                                ' list.
-                                Condition = DT_Feature.FeatureValueColumn.Caption & " Like '*" & DR_Search.FeatureValue.Replace("'", "''") & "*'"
+                                ' wildcard. As for the other types, an empty value adds no check.
+                                If DR_Search.FeatureValue <> String.Empty Then
+                                    Condition = DT_Feature.FeatureValueColumn.Caption & " Like '*" & DR_Search.FeatureValue.Replace("'", "''") & "*'"
+                                Else
+                                    Condition = String.Empty
+                                End If
 
                             Case Else
                                 ' For the other types, an empty value adds no check for that
@@ -736,11 +738,10 @@ Partial Public Module DocumentExtra
             End If
 
         Catch ex As Exception
-            ' Errors are not rethrown here; the caller gets the deadlines added before the
-            ' failure.
             If manager Then
                 CommandConnection.Transaction.Rollback()
             End If
+            Throw ex
 
         Finally
             If manager Then
@@ -760,6 +761,7 @@ Partial Public Module DocumentExtra
     Friend Function ShowEntity(Optional ByVal id As Integer = Nothing) As System.Windows.Forms.DialogResult
         Dim Form As New Forms.DocumentExtra.frmDocumentExtra_Single(id)
         ShowEntity = Form.ShowDialog()
+        Form.Dispose()
         Form = Nothing
     End Function
 
@@ -861,11 +863,10 @@ Partial Public Module DocumentExtra
             End If
 
         Catch ex As Exception
-            ' Errors are not rethrown here; the caller gets whatever rows were gathered before the
-            ' failure.
             If manager Then
                 CommandConnection.Transaction.Rollback()
             End If
+            Throw ex
 
 
         Finally

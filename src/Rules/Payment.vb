@@ -206,7 +206,7 @@ Namespace Rules
                 ' Rows whose IdPayment equals this Id are legs that point back at this one, such
                 ' as the incoming leg when the outgoing leg of a giro is edited. Only the first
                 ' such row is updated.
-                p = GetList(condition)
+                p = GetList(condition, CommandConnection)
 
                 ' If no leg points back at this row, nothing else is changed.
                 If p.Rows.Count > 0 Then
@@ -737,7 +737,10 @@ Namespace Rules
                 ' Only cash and check movements count, on any bank, up to the same cut-off as the
                 ' bank balance.
                 DT_m = cmdSelect(DT_m, commandText, CommandConnection)
-                If (DT_m.Rows.Count > 0 AndAlso Not IsDBNull(DT_m.Rows(0)(1))) Then PreviousBalance += DT_m.Rows(0)(1)
+                ' One row per bank: every one counts.
+                For Each r As DataRow In DT_m.Rows
+                    If Not IsDBNull(r(1)) Then PreviousBalance += r(1)
+                Next
 
 
                 'Uscite
@@ -748,7 +751,9 @@ Namespace Rules
                             & "HAVING " & DT_PB.IdFlowColumn.Caption & "=" & Contability.Flow.Out
                 DT_m = New DataTable
                 DT_m = cmdSelect(DT_m, commandText, CommandConnection)
-                If (DT_m.Rows.Count > 0 AndAlso Not IsDBNull(DT_m.Rows(0)(1))) Then PreviousBalance -= DT_m.Rows(0)(1)
+                For Each r As DataRow In DT_m.Rows
+                    If Not IsDBNull(r(1)) Then PreviousBalance -= r(1)
+                Next
 
                 ' The opening amount comes from the settings rather than from a bank. For example,
                 ' in 800, out 300 and an opening amount of 200 give 700.
@@ -796,6 +801,7 @@ Namespace Rules
 
 
             ShowEntity = frm.ShowDialog
+            frm.Dispose()
             frm = Nothing
 
         End Function
@@ -805,6 +811,7 @@ Namespace Rules
             Dim frm As New Forms.PaymentCard.frmPaymentCard(IdCard, Month, Year)
 
             ShowEntityCard = frm.ShowDialog
+            frm.Dispose()
             frm = Nothing
 
         End Function
@@ -814,6 +821,7 @@ Namespace Rules
             Dim frm As New Forms.PaymentBank.frmPaymentBank(IdBank, Month, Year)
 
             ShowEntityBank = frm.ShowDialog
+            frm.Dispose()
             frm = Nothing
 
         End Function
@@ -823,6 +831,7 @@ Namespace Rules
             Dim frm As New Forms.PaymentCash.frmPaymentCash(Month, Year, 0)
 
             ShowEntityCash = frm.ShowDialog
+            frm.Dispose()
             frm = Nothing
 
         End Function

@@ -56,6 +56,8 @@ Namespace Rules
                 ' payment id.
                 DT.Rows.Item(0).Item(DT.IdPaymentColumn) = Payment.AddNew(DTPayment, 0, CommandConnection)
                 DataPLAN_SDK.Rules.DataAccess.cmdInsert(DT, CommandConnection, False)
+                ' The closing payment's id is what the caller gets back.
+                AddNew = DT.Rows.Item(0).Item(DT.IdPaymentColumn)
                 If IsStartingTansaction Then
                     CommandConnection.Transaction.Commit()
                 End If

@@ -75,6 +75,15 @@ Public Class AccountTests
         Assert.Equal(FormatNumber(0, 2), totals.lblOut.Text)
         Assert.Equal(FormatNumber(50, 2), totals.lblBalance.Text)
 
+        ' A person chosen while another's documents load is shown after them, alone.
+        screen.BeginInvoke(New MethodInvoker(Sub() screen.tvPeople.SelectedNode = screen.tvPeople.Nodes(0).Nodes(1)))
+        screen.txtYear.Value = Today.Year
+        Application.DoEvents()
+        Assert.Equal(2, screen.tcDocument.TabPages.Count)
+        Assert.EndsWith("Russo Anna", screen.lblPeople.Text)
+        Assert.Equal(FormatNumber(1000, 2), Summary(screen).lblIN.Text)
+
+        screen.tvPeople.SelectedNode = screen.tvPeople.Nodes(0).Nodes(0)
         DataPLAN_SDK.Forms.Dialogs.Answers.Enqueue(DialogResult.OK)
         screen.btnTrash.PerformClick()
         Assert.Equal({"Russo Anna"}, Names(screen.tvPeople.Nodes(0).Nodes))

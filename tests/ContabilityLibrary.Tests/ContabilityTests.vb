@@ -141,6 +141,18 @@ Public Class ContabilityTests
         smear.btnLoad.PerformClick()
         Assert.Equal(second, CLng(smear.DGW.Rows.Cast(Of DataGridViewRow)().Single().Cells(0).Value))
         Assert.Equal(FormatNumber(30, 2), smear.lblBalance.Text)
+
+        ' Amounts in cents that add up to the first balances leave nothing for the next document.
+        Sql("INSERT INTO People (EntityName, EntityDescription, IdFlow, NameComplete, IsTrashed) VALUES ('Supplier', 'Fornitori', 2, 'Verdi Srl', 0)")
+        Extra(4, New Date(Today.Year, 1, 1), Flow.Out, 10.1)
+        Extra(5, New Date(Today.Year, 1, 2), Flow.Out, 20.7)
+        smear.cmbFlow.SelectedIndex = 1
+        smear.btnLoad.PerformClick()
+        Assert.Equal(FormatNumber(100.8, 2), smear.lblBalance.Text)
+        xPlanToolkit.Windows.Form.MessageBox.Dialog.Answers.Enqueue(DialogResult.OK)
+        smear.txtImport.Value = 30.8
+        smear.btnOK.PerformClick()
+        Assert.Equal({10.1, 20.7}, Query("SELECT Import FROM Payment WHERE IdFlow=2 ORDER BY Id").Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(0))).ToArray())
     End Sub
 
     <Fact>

@@ -126,6 +126,8 @@ Public Class DocumentExtraTests
         Dim first As Long = Add("12", New Date(2026, 5, 1), "ROSSI MARIO", Flow.In, 10, "rosso scuro", "A1")
         Dim second As Long = Add("3", New Date(2026, 5, 2), "BIANCHI", Flow.Out, 20, "verde", "A1")
         Dim third As Long = Add("4", New Date(2025, 5, 3), "ROSSINI", Flow.Out, 30, "rosa d'oro", "B'2")
+        ' A text feature defined after the documents were saved, left empty in every search.
+        Sql("INSERT INTO Feature_Entity_Default (EntityName, Name, IdType, FeatureValue) VALUES ('ContabilityLibrary', 'Note', 5, '')")
 
         Dim list As Func(Of DocumentExtra.SearchFilter, Long()) = Function(f) Ids(DocumentExtra.GetList(f))
         Assert.Equal({first}, list(New DocumentExtra.SearchFilter With {.DocumentNumber = "12"}))
@@ -281,5 +283,55 @@ Public Class DocumentExtraTests
         Assert.Equal({"Colore", "Codice", "Taglia"}, saved.Rows.Cast(Of Feature)().Select(Function(r) r.Name).ToArray())
         Assert.Equal("blu", CType(saved.Rows(0), Feature).FeatureValue)
         Assert.Equal(1, CType(saved.Rows(2), Feature).IdType)
+    End Sub
+
+    <Fact>
+    Public Sub WithoutEditRightsNoKeyOrDoubleClickOfTheListsOpensOrTrashes()
+        Dim id As Long = Add("1", Today, "ROSSI", Flow.In, 10)
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim press As Action(Of Control, Keys) = Sub(c, k) GetType(Control).GetMethod("OnKeyDown", flags).Invoke(c, {New KeyEventArgs(k)})
+        Dim doubleClick As Action(Of Control) = Sub(c) GetType(Control).GetMethod("OnMouseDoubleClick", flags).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+        Dim opened As Integer = 0
+        Using watch As New Timer With {.Interval = 50}
+            AddHandler watch.Tick, Sub()
+                                       For Each editor As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToArray()
+                                           opened += 1
+                                           editor.DialogResult = DialogResult.Cancel
+                                       Next
+                                   End Sub
+            watch.Start()
+            ' Answers held for a question or an error, so that a failure can't wait on a dialog.
+            For i As Integer = 1 To 4
+                xPlanToolkit.Windows.Form.MessageBox.Dialog.Answers.Enqueue(DialogResult.Yes)
+            Next
+            Try
+                DataPLAN_SDK.Rules.Security.Common.SetPermission("ContabilityLibrary", DataPLAN_SDK.Rules.Security.Common.PermitionType.Modify, False)
+                Dim list As ContabilityLibrary.Forms.DocumentExtra.frmDocumentExtra = Open(Document.SubEntityType.Extra)
+                For Each key As Keys In {Keys.F2, Keys.F3, Keys.Delete}
+                    press(list, key)
+                Next
+                doubleClick(list.DGW)
+
+                DataPLAN_SDK.Rules.Security.Common.SetPermission("ContabilityLibrary", DataPLAN_SDK.Rules.Security.Common.PermitionType.Write, False)
+                Dim note As ContabilityLibrary.Forms.FirstNote.frmFirstNote = Open(Document.SubEntityType.FirstNote)
+                Assert.Equal(1, note.DGW.RowCount)
+                Dim contability As ContabilityLibrary.Forms.Contability.frmContability = Open(Document.SubEntityType.Contability)
+                Sql("INSERT INTO Payment (IdFlow, DatePayment, IdPaymentType, IdDocument, Import, EntityName, SubEntityType, IdPayment) VALUES (1, '" & Today.ToString("yyyy-MM-dd") & "', 2, " & id & ", 4, 'ContabilityLibrary', 0, 0)")
+                Dim payments As ContabilityLibrary.Forms.Payment.frmPayment = Open(Document.SubEntityType.Payment)
+                Assert.Equal(1, payments.DGW.RowCount)
+                For Each screen As Form In {note, contability, payments}
+                    press(screen, Keys.F2)
+                    press(screen, Keys.Delete)
+                    doubleClick(screen.Controls.Find("DGW", True).Single())
+                Next
+            Finally
+                DataPLAN_SDK.Rules.Security.Common.SetPermission("ContabilityLibrary", DataPLAN_SDK.Rules.Security.Common.PermitionType.Modify, True)
+                DataPLAN_SDK.Rules.Security.Common.SetPermission("ContabilityLibrary", DataPLAN_SDK.Rules.Security.Common.PermitionType.Write, True)
+            End Try
+        End Using
+        Assert.Equal(0, opened)
+        Assert.Equal(4, xPlanToolkit.Windows.Form.MessageBox.Dialog.Answers.Count)
+        Assert.False(DocumentExtra.GetSingle(id)(0).IsTrashed)
+        Assert.Equal(1, Payment.GetList(New Payment.SearchFilter).Count)
     End Sub
 End Class

@@ -32,6 +32,14 @@ Public Class HostCallTests
         Assert.Equal("ContabilityLibrary", rows(1).EntityName)
         Assert.Equal(Document.GetSubEntityTypeString(Document.SubEntityType.Extra), rows(1).SubEntityDescription)
         Assert.NotEmpty(rows(1).Image)
+
+        ' Without the right to read, the host is told so, not handed an empty list.
+        Try
+            DataPLAN_SDK.Rules.Security.Common.SetPermission("ContabilityLibrary", DataPLAN_SDK.Rules.Security.Common.PermitionType.Read, False)
+            Assert.Throws(Of UnauthorizedAccessException)(Sub() Library.DeadlineGetList())
+        Finally
+            DataPLAN_SDK.Rules.Security.Common.SetPermission("ContabilityLibrary", DataPLAN_SDK.Rules.Security.Common.PermitionType.Read, True)
+        End Try
     End Sub
 
     <Fact>

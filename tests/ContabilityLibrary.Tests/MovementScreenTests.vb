@@ -79,6 +79,7 @@ Public Class MovementScreenTests
             Movement(Payment.PaymentType.CASH, Flow.In, 400, before, Document.SubEntityType.PaymentCash)
             Movement(Payment.PaymentType.CASH, Flow.Out, 90, before, Document.SubEntityType.PaymentCash)
             Movement(Payment.PaymentType.CHECK, Flow.In, 250, before, Document.SubEntityType.PaymentCash)
+            Movement(Payment.PaymentType.CHECK, Flow.In, 30, before, Document.SubEntityType.PaymentCash, idBank:=1)
             Movement(Payment.PaymentType.DEPOSIT, Flow.In, 100, before, Document.SubEntityType.PaymentBank, idBank:=1)
 
             ' A check entered through the cash screen's entry comes in, whatever flow cash left there.
@@ -92,15 +93,15 @@ Public Class MovementScreenTests
             entry.btnAdd.PerformClick()
             Assert.Contains(20.0, FirstNote("InCash"))
 
-            ' One month's balance after is the next month's balance before; the deposit is listed, not counted.
+            ' One month's balance after is the next month's balance before, checks on a bank too; the deposit is listed, not counted.
             Dim screen As ContabilityLibrary.Forms.PaymentCash.frmPaymentCash = Open(Document.SubEntityType.PaymentCash)
             Assert.Equal(1, screen.DGW.Rows.Count)
-            Assert.Equal(FormatNumber(710.75, 2), screen.lblPreviousBalance.Text)
-            Assert.Equal(FormatNumber(730.75, 2), screen.lblBalance.Text)
+            Assert.Equal(FormatNumber(740.75, 2), screen.lblPreviousBalance.Text)
+            Assert.Equal(FormatNumber(760.75, 2), screen.lblBalance.Text)
             screen.btnMonthPrevious.PerformClick()
-            Assert.Equal(4, screen.DGW.Rows.Count)
+            Assert.Equal(5, screen.DGW.Rows.Count)
             Assert.Equal(FormatNumber(150.75, 2), screen.lblPreviousBalance.Text)
-            Assert.Equal(FormatNumber(710.75, 2), screen.lblBalance.Text)
+            Assert.Equal(FormatNumber(740.75, 2), screen.lblBalance.Text)
         Finally
             Setting.Settings.CashPreviousBalance = opening
         End Try

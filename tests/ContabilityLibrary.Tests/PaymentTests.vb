@@ -157,11 +157,12 @@ Public Class PaymentTests
         row.IdCard = 1
         row.DateClosed = New Date(2026, 3, 20)
         closing.Rows.Add(row)
-        PaymentCard.AddNew(closing, New Date(2026, 4, 5))
+        Dim idPayment As Long = PaymentCard.AddNew(closing, New Date(2026, 4, 5))
 
         Assert.True(PaymentCard.CheckClosed(1, 3, 2026))
         Dim bank As Pay.PaymentRow = Payment.GetListForBank(New Payment.SearchFilter With {.IdBank = "2"}).Cast(Of Pay.PaymentRow)().Single()
         Assert.Equal(-40.0, bank.Import)
+        Assert.Equal(CLng(bank.Id), idPayment)
         Assert.Equal(New Date(2026, 4, 5), bank.DatePayment)
         Assert.Equal(CLng(bank.Id), CLng(Query("SELECT IdPayment FROM PaymentCard WHERE DateClosed LIKE '2026-03-20%'").Rows(0)(0)))
     End Sub

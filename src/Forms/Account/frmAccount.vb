@@ -79,7 +79,8 @@ Public Class frmAccount
             For Each r As DataPLAN_SDK.Data.Common.EntityRow In dt.Rows
                 ' A group node's Name is the first letter, uppercased, so Find can return the
                 ' existing group for later people with the same initial.
-                Dim key As String = Mid(r.NameComplete, 1, 1).ToUpper
+                ' An empty name goes under a blank group, since Find takes no empty key.
+                Dim key As String = Mid(r.NameComplete & " ", 1, 1).ToUpper
                 ' Only top-level nodes are searched, because letter groups are never nested.
                 Dim n As TreeNode() = Me.tvPeople.Nodes.Find(key, False)
                 Dim AbcNode As TreeNode
@@ -224,8 +225,9 @@ Public Class frmAccount
                             rtbl.table.RowStyles.Add(New RowStyle(SizeType.Absolute, 30))
 
                             Me.pbDocument.Value += 1
-                            ' Lets the progress bar repaint between document types.
-                            Application.DoEvents()
+                            ' Lets the progress bar repaint between document types; clicks and
+                            ' keys wait until the load is over.
+                            Me.pbDocument.Refresh()
                         Next
 
                         rtbl.lblIN.Text = FormatNumber(rtbl.lblIN.Text, 2)
@@ -308,6 +310,10 @@ Public Class frmAccount
             ' True.
             m_LoadDocument = False
             Me.cmbPeopleEntityName_SelectedIndexChanged(cmbPeopleEntityName, System.EventArgs.Empty)
+            ' No person's documents stay shown, and the first person can be chosen with a click.
+            Me.tvPeople.SelectedNode = Nothing
+            Me.tcDocument.TabPages.Clear()
+            Me.lblPeople.Text = "Seleziona un people"
             m_LoadDocument = True
         Catch ex As Exception
             MessageBox.Dialog.Show(ex)

@@ -79,9 +79,10 @@ Public Class frmContability
             Case Keys.F5
                 Grid_Fill()
             Case Keys.F2
-                btnModify_Click(btnModify, EventArgs.Empty)
+                ' The edit keys act only while their button is enabled.
+                If btnModify.Enabled Then btnModify_Click(btnModify, EventArgs.Empty)
             Case Keys.Delete
-                btnDelete_Click(btnDelete, EventArgs.Empty)
+                If btnDelete.Enabled Then btnDelete_Click(btnDelete, EventArgs.Empty)
         End Select
 
     End Sub
@@ -323,7 +324,7 @@ Public Class frmContability
         ' With DoubleClickModify off, the form works as a picker, and a double-click returns OK
         ' instead of opening the row.
         If DoubleClickModify Then
-            btnModify_Click(btnModify, EventArgs.Empty)
+            If btnModify.Enabled Then btnModify_Click(btnModify, EventArgs.Empty)
         Else
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
         End If

@@ -79,7 +79,7 @@ Public Class frmDocumentExtra
     Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         ' These shortcuts reach the form before the grid because KeyPreview is set in the
-        ' designer.
+        ' designer. The edit keys act only while their button is enabled.
         Select Case e.KeyCode
 
             Case Keys.Escape
@@ -93,15 +93,15 @@ Public Class frmDocumentExtra
 
             Case Keys.F2
 
-                Me.btnModify_Click(Me.btnModify, EventArgs.Empty)
+                If Me.btnModify.Enabled Then Me.btnModify_Click(Me.btnModify, EventArgs.Empty)
 
             Case Keys.F3
 
-                Me.btnNew_Click(Me.btnNew, EventArgs.Empty)
+                If Me.btnNew.Enabled Then Me.btnNew_Click(Me.btnNew, EventArgs.Empty)
 
             Case Keys.Delete
 
-                Me.btnDelete_Click(Me.btnDelete, EventArgs.Empty)
+                If Me.btnDelete.Enabled Then Me.btnDelete_Click(Me.btnDelete, EventArgs.Empty)
 
             Case Keys.F9
 
@@ -300,6 +300,7 @@ Public Class frmDocumentExtra
         Dim frm As New frmDocumentExtra_Feature_Default()
 
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 
@@ -323,7 +324,7 @@ Public Class frmDocumentExtra
 
         If Me.DoubleClickModify Then
 
-            Me.btnModify_Click(Me.btnModify, EventArgs.Empty)
+            If Me.btnModify.Enabled Then Me.btnModify_Click(Me.btnModify, EventArgs.Empty)
 
         Else
 

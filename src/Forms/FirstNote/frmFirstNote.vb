@@ -98,16 +98,17 @@ Public Class frmFirstNote
         Select Case (e.KeyCode)
             Case Keys.Escape
                 ' KeyPreview is on, so these keys reach the form before the grid handles them.
+                ' The edit keys act only while their button is enabled.
                 Me.Dispose()
                 Exit Select
             Case Keys.F5
                 Grid_Fill()
                 Exit Select
             Case Keys.F2
-                Me.btnModify_Click(Me.btnModify, EventArgs.Empty)
+                If Me.btnModify.Enabled Then Me.btnModify_Click(Me.btnModify, EventArgs.Empty)
                 Exit Select
             Case Keys.Delete
-                Me.btnDelete_Click(Me.btnDelete, EventArgs.Empty)
+                If Me.btnDelete.Enabled Then Me.btnDelete_Click(Me.btnDelete, EventArgs.Empty)
                 Exit Select
         End Select
     End Sub
@@ -312,7 +313,7 @@ Public Class frmFirstNote
         ' DoubleClickModify chooses between opening the entry and returning the row as a
         ' selection.
         If Me.DoubleClickModify Then
-            Me.btnModify_Click(Me.btnModify, EventArgs.Empty)
+            If Me.btnModify.Enabled Then Me.btnModify_Click(Me.btnModify, EventArgs.Empty)
         Else
             Me.DialogResult = Windows.Forms.DialogResult.OK
         End If

@@ -66,15 +66,15 @@ Public Class frmPayment
     End Sub
     ''' <summary>
     ''' KeyPreview is on, so these keys reach the form before the grid. Escape disposes the form
-    ''' outright.
+    ''' outright. The edit keys act only while their button is enabled.
     ''' </summary>
     Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         'TEMPLATE: Tasti scorciatoia
         Select Case e.KeyCode
             Case Keys.Escape : Dispose()
             Case Keys.F5 : Grid_Fill(0)
-            Case Keys.F2 : btnModify_Click(btnModify, EventArgs.Empty)
-            Case Keys.Delete : btnDelete_Click(btnDelete, EventArgs.Empty)
+            Case Keys.F2 : If btnModify.Enabled Then btnModify_Click(btnModify, EventArgs.Empty)
+            Case Keys.Delete : If btnDelete.Enabled Then btnDelete_Click(btnDelete, EventArgs.Empty)
         End Select
     End Sub
     Public Overloads Sub Requery()
@@ -297,6 +297,7 @@ Public Class frmPayment
                 If .ShowDialog() = DialogResult.OK Then
                     Grid_Fill()
                 End If
+                .Dispose()
             End With
 
         Catch ex As Exception
@@ -320,7 +321,7 @@ Public Class frmPayment
     ''' </summary>
     Private Sub DGW_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DGW.MouseDoubleClick
         If DoubleClickModify = True Then
-            btnModify_Click(btnModify, EventArgs.Empty)
+            If btnModify.Enabled Then btnModify_Click(btnModify, EventArgs.Empty)
         Else
             DialogResult = Windows.Forms.DialogResult.OK
         End If

@@ -22,6 +22,7 @@ Public Class frmPaymentSmear
 
         ' Documents loaded for the previous flow are dropped, so the user has to load them again.
         Me.DGW.DataSource = Nothing
+        Me.btnOK.Enabled = False
     End Sub
     Private Sub cmbPeopleEntityName_Fill()
         Try
@@ -189,7 +190,8 @@ Public Class frmPaymentSmear
                     Payment.SubEntityType = cd.SubEntityType
                     '
                     dt.Rows.Add(Payment)
-                    TotalImportToSmear -= Payment.Import
+                    ' Kept to the cent, so that no rest of a sum of doubles reaches the next document.
+                    TotalImportToSmear = Math.Round(TotalImportToSmear - Payment.Import, 2)
                     ' Stopping here keeps documents after the last one reached from getting a
                     ' payment row.
                     If TotalImportToSmear = 0 Then Exit For
