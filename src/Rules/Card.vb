@@ -16,33 +16,33 @@ Public Module Card
         ' and nothing needs rolling back.
         DataPLAN_SDK.Rules.Security.Common.HavePermission(Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Create)
 
-        Dim TareActive As Boolean = False
+        Dim InTransaction As Boolean = False
 
         Dim Id As Long
 
         Try
-            ' TareActive records ownership. Only a method that created the connection commits,
+            ' InTransaction records ownership. Only a method that created the connection commits,
             ' rolls back and closes it. With a caller's connection all of that is left to the
             ' caller, so several calls share one transaction.
             If IsNothing(CommandConnection) Then
-                TareActive = True
+                InTransaction = True
                 CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
             End If
 
             ' The value cmdInsert returns is the Id this function returns.
             Id = DataPLAN_SDK.Rules.DataAccess.cmdInsert(DT, CommandConnection, False)
 
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Transaction.Commit()
             End If
 
         Catch ex As Exception
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Transaction.Rollback()
             End If
             Throw ex
         Finally
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Connection.Close()
             End If
         End Try
@@ -54,11 +54,11 @@ Public Module Card
     Friend Sub Modify(ByVal DT_M As Data.Payment.CardDataTable, Optional ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing)
         DataPLAN_SDK.Rules.Security.Common.HavePermission(Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Create)
 
-        Dim TareActive As Boolean = False
+        Dim InTransaction As Boolean = False
 
         Try
             If IsNothing(CommandConnection) Then
-                TareActive = True
+                InTransaction = True
                 CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
             End If
             ' Only the first row of DT_M is used. An empty table throws here, which causes a
@@ -74,16 +74,16 @@ Public Module Card
 
             DataPLAN_SDK.Rules.DataAccess.cmdModify(DT, CommandConnection)
 
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Transaction.Commit()
             End If
         Catch ex As Exception
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Transaction.Rollback()
             End If
             Throw ex
         Finally
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Connection.Close()
             End If
         End Try
@@ -93,11 +93,11 @@ Public Module Card
     Friend Sub Delete(ByVal Id As Integer, Optional ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing)
         DataPLAN_SDK.Rules.Security.Common.HavePermission(Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Create)
 
-        Dim TareActive As Boolean = False
+        Dim InTransaction As Boolean = False
 
         Try
             If IsNothing(CommandConnection) Then
-                TareActive = True
+                InTransaction = True
                 CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
             End If
 
@@ -125,16 +125,16 @@ Public Module Card
             ' GetSingle.
             DataPLAN_SDK.Rules.DataAccess.cmdDelete(DT.TableName, " WHERE " & DT.IdColumn.Caption & " = " & Id, CommandConnection)
 
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Transaction.Commit()
             End If
         Catch ex As Exception
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Transaction.Rollback()
             End If
             Throw ex
         Finally
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Connection.Close()
             End If
         End Try
@@ -144,7 +144,7 @@ Public Module Card
     Friend Function GetList(ByVal Condition As String, Optional ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing) As Data.Payment.CardDataTable
         DataPLAN_SDK.Rules.Security.Common.HavePermission(Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Read)
 
-        Dim TareActive As Boolean = False
+        Dim InTransaction As Boolean = False
 
         Dim DT As Data.Payment.CardDataTable
         Dim DTT As Data.Payment.CardDataTable
@@ -152,7 +152,7 @@ Public Module Card
 
         Try
             If IsNothing(CommandConnection) Then
-                TareActive = True
+                InTransaction = True
                 CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
             End If
 
@@ -164,17 +164,17 @@ Public Module Card
             Query += " " + Condition
             DT = DataPLAN_SDK.Rules.DataAccess.cmdSelect(DTT, Query, CommandConnection)
 
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Transaction.Commit()
             End If
 
         Catch ex As Exception
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Transaction.Rollback()
             End If
             Throw ex
         Finally
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Connection.Close()
             End If
         End Try
@@ -186,7 +186,7 @@ Public Module Card
     Friend Function GetSingle(ByVal Id As Long, Optional ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing) As Data.Payment.CardDataTable
         DataPLAN_SDK.Rules.Security.Common.HavePermission(Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Read)
 
-        Dim TareActive As Boolean = False
+        Dim InTransaction As Boolean = False
 
         Dim DT As Data.Payment.CardDataTable
         Dim DTT As Data.Payment.CardDataTable
@@ -194,7 +194,7 @@ Public Module Card
 
         Try
             If IsNothing(CommandConnection) Then
-                TareActive = True
+                InTransaction = True
                 CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
             End If
 
@@ -204,17 +204,17 @@ Public Module Card
             ' rather than an error.
             DT = GetList(" WHERE " & DTT.IdColumn.Caption & " = " & Id, CommandConnection)
 
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Transaction.Commit()
             End If
 
         Catch ex As Exception
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Transaction.Rollback()
             End If
             Throw ex
         Finally
-            If TareActive Then
+            If InTransaction Then
                 CommandConnection.Connection.Close()
             End If
         End Try
