@@ -437,22 +437,22 @@ Partial Public Module DocumentExtra
 
             Dim DT As New DataPLAN_SDK.Data.Security.Security_UserActionDataTable
             Dim Query As String = String.Empty
-            Dim DT_PaymentHistory As New Data.DocumentExtra.DocumentExtra_HistoryDataTable
+            Dim DT_History As New Data.DocumentExtra.DocumentExtra_HistoryDataTable
 
             'User
-            Query = "Select " & DT_PaymentHistory.IdColumn.Caption & ", " & DT_PaymentHistory.DocumentDateColumn.Caption & "&' - '&" & DT_PaymentHistory.DocumentNumberColumn.Caption & "&' - '&" & DT_PaymentHistory.PeopleNameColumn.Caption & " AS " & DT.NameColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityName & "' AS " & DT.EntityNameColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityDescription & "' AS " & DT.EntityDescriptionColumn.Caption & ", '-1' AS " & DT.SubEntityTypeColumn.Caption & ", '-' AS " & DT.SubEntityDescriptionColumn.Caption & ", " & DT_PaymentHistory.HistoryUserColumn.Caption & ", " & DT_PaymentHistory.HistoryDateColumn.Caption & ", " & DT_PaymentHistory.HistoryIdActionColumn.Caption & ", " & DT_PaymentHistory.IsTrashedColumn.Caption & " " & _
-                    "FROM " & DT_PaymentHistory.TableName & " " & _
+            Query = "Select " & DT_History.IdColumn.Caption & ", " & DT_History.DocumentDateColumn.Caption & "&' - '&" & DT_History.DocumentNumberColumn.Caption & "&' - '&" & DT_History.PeopleNameColumn.Caption & " AS " & DT.NameColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityName & "' AS " & DT.EntityNameColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityDescription & "' AS " & DT.EntityDescriptionColumn.Caption & ", '-1' AS " & DT.SubEntityTypeColumn.Caption & ", '-' AS " & DT.SubEntityDescriptionColumn.Caption & ", " & DT_History.HistoryUserColumn.Caption & ", " & DT_History.HistoryDateColumn.Caption & ", " & DT_History.HistoryIdActionColumn.Caption & ", " & DT_History.IsTrashedColumn.Caption & " " & _
+                    "FROM " & DT_History.TableName & " " & _
                     "WHERE "
 
             ' An empty username lists the actions of all users.
             If HistoryUsername.Length > 0 Then
-                Query &= DT_PaymentHistory.HistoryUserColumn.Caption & "='" & HistoryUsername.Replace("'", "''") & "' AND "
+                Query &= DT_History.HistoryUserColumn.Caption & "='" & HistoryUsername.Replace("'", "''") & "' AND "
             End If
 
             ' Dates are widened to whole days. The lower bound is 00:00:00 of the From day, and
             ' the upper bound is strictly before 23:59:59 of the To day. Example: 3 to 5 March
             ' covers 3 March 00:00 up to, but not including, 5 March 23:59:59.
-            Query &= DT_PaymentHistory.HistoryDateColumn.Caption & ">=" & xPlanToolkit.SQL.QueryFormat.DateTime(New Date(HistoryDateFrom.Year, HistoryDateFrom.Month, HistoryDateFrom.Day, 0, 0, 0)) & " AND " & DT_PaymentHistory.HistoryDateColumn.Caption & "<" & xPlanToolkit.SQL.QueryFormat.DateTime(New Date(HistoryDateTo.Year, HistoryDateTo.Month, HistoryDateTo.Day, 23, 59, 59)) & " " & _
+            Query &= DT_History.HistoryDateColumn.Caption & ">=" & xPlanToolkit.SQL.QueryFormat.DateTime(New Date(HistoryDateFrom.Year, HistoryDateFrom.Month, HistoryDateFrom.Day, 0, 0, 0)) & " AND " & DT_History.HistoryDateColumn.Caption & "<" & xPlanToolkit.SQL.QueryFormat.DateTime(New Date(HistoryDateTo.Year, HistoryDateTo.Month, HistoryDateTo.Day, 23, 59, 59)) & " " & _
                     "ORDER BY " & DT.IdColumn.Caption & "," & DT.HistoryUserColumn.Caption & "," & DT.HistoryDateColumn.Caption
 
             DT = cmdSelect(DT, Query, CommandConnection)

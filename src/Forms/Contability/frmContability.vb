@@ -63,12 +63,12 @@ Public Class frmContability
     Private Sub frm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Write permission enables or disables modify and delete on both the toolbar and the
         ' context menu.
-        Dim canRead As Boolean = DataPLAN_SDK.Rules.Security.Common.CheckPermission(ContabilityLibrary.Rules.Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Write)
+        Dim canWrite As Boolean = DataPLAN_SDK.Rules.Security.Common.CheckPermission(ContabilityLibrary.Rules.Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Write)
 
-        Me.btnModify.Enabled = canRead
-        Me.btnDelete.Enabled = canRead
-        btnModifyContext.Enabled = canRead
-        btnDeleteContext.Enabled = canRead
+        Me.btnModify.Enabled = canWrite
+        Me.btnDelete.Enabled = canWrite
+        btnModifyContext.Enabled = canWrite
+        btnDeleteContext.Enabled = canWrite
 
     End Sub
     Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
