@@ -709,8 +709,8 @@ Partial Public Module DocumentExtra
             Dim DR_Deadline As DataPLAN_SDK.Data.Common.DeadlineRow
             Dim SearchFilter As New DataPLAN_SDK.Rules.Common.Contability.SearchFilter
 
-            ' 0 asks GetContability for documents of both flows.
-            SearchFilter.IdFlow = 0
+            ' All asks GetContability for documents of both flows.
+            SearchFilter.IdFlow = DataPLAN_SDK.Rules.Common.Contability.Flow.All
 
             For Each DR As DataPLAN_SDK.Data.Common.ContabilityDocumentRow In Rules.DocumentExtra.GetContability(SearchFilter, CommandConnection)
                 ' Only documents with an amount still to settle become deadlines, and each is
@@ -786,8 +786,8 @@ Partial Public Module DocumentExtra
             Dim Query As String
             Dim Condition As String = DT_DocumentExtra.IsTrashedColumn.Caption & "=FALSE"
 
-            ' IdFlow 0 means no flow filter, so both in and out documents are returned.
-            If filter.IdFlow <> 0 Then 'IN
+            ' Flow.All means no flow filter, so both in and out documents are returned.
+            If filter.IdFlow <> DataPLAN_SDK.Rules.Common.Contability.Flow.All Then 'IN
                 Condition &= " AND " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdFlowColumn.Caption & "=" & filter.IdFlow
             End If
 
@@ -800,9 +800,9 @@ Partial Public Module DocumentExtra
             End If
 
             'IN
-            Query = "SELECT " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "," & DT_DocumentExtra.DocumentNumberColumn.Caption & ", " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdFlowColumn.Caption & ", " & DT_DocumentExtra.IsTrashedColumn.Caption & ", " & 1 & " AS " & GetContability.IdFlowColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "&' - '&" & DT_DocumentExtra.DocumentNumberColumn.Caption & "&' - '&" & DT_DocumentExtra.PeopleNameColumn.Caption & " AS " & GetContability.EntityInfoColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityName & "' AS " & GetContability.EntityNameColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityDescription & "' AS " & GetContability.EntityDescriptionColumn.Caption & ", " & 0 & " AS " & GetContability.SubEntityTypeColumn.Caption & ", '" & GetSubEntityTypeString(SubEntityType.Extra) & "' AS " & GetContability.SubEntityDescriptionColumn.Caption & ", " & DT_DocumentExtra.TotalIvaColumn.Caption & " AS " & GetContability.InTotalIvaColumn.Caption & " " & _
+            Query = "SELECT " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "," & DT_DocumentExtra.DocumentNumberColumn.Caption & ", " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdFlowColumn.Caption & ", " & DT_DocumentExtra.IsTrashedColumn.Caption & ", " & DataPLAN_SDK.Rules.Common.Contability.Flow.In & " AS " & GetContability.IdFlowColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "&' - '&" & DT_DocumentExtra.DocumentNumberColumn.Caption & "&' - '&" & DT_DocumentExtra.PeopleNameColumn.Caption & " AS " & GetContability.EntityInfoColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityName & "' AS " & GetContability.EntityNameColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityDescription & "' AS " & GetContability.EntityDescriptionColumn.Caption & ", " & SubEntityType.Extra & " AS " & GetContability.SubEntityTypeColumn.Caption & ", '" & GetSubEntityTypeString(SubEntityType.Extra) & "' AS " & GetContability.SubEntityDescriptionColumn.Caption & ", " & DT_DocumentExtra.TotalIvaColumn.Caption & " AS " & GetContability.InTotalIvaColumn.Caption & " " & _
                     "FROM " & DT_DocumentExtra.TableName & " " & _
-                    "WHERE " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdFlowColumn.Caption & "=" & 1 & " AND " & Condition & " " & _
+                    "WHERE " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdFlowColumn.Caption & "=" & DataPLAN_SDK.Rules.Common.Contability.Flow.In & " AND " & Condition & " " & _
                     "ORDER By " & DT_DocumentExtra.DocumentDateColumn.Caption & "," & DT_DocumentExtra.DocumentNumberColumn.Caption
 
             ' Flow 1 rows carry their total in InTotalIva, and the flow 2 query below fills
@@ -810,9 +810,9 @@ Partial Public Module DocumentExtra
             GetContability.Merge(cmdSelect(GetContability, Query, CommandConnection))
             xPlanToolkit.Common.DataTable.Utility.FillImage(GetContability, GetContability.ImageColumn.Caption, My.Resources.Resources.Document)
             'OUT
-            Query = "SELECT " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "," & DT_DocumentExtra.DocumentNumberColumn.Caption & ", " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdFlowColumn.Caption & ", " & DT_DocumentExtra.IsTrashedColumn.Caption & ", " & 2 & " AS " & GetContability.IdFlowColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "&' - '&" & DT_DocumentExtra.DocumentNumberColumn.Caption & "&' - '&" & DT_DocumentExtra.PeopleNameColumn.Caption & " AS " & GetContability.EntityInfoColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityName & "' AS " & GetContability.EntityNameColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityDescription & "' AS " & GetContability.EntityDescriptionColumn.Caption & ", " & 0 & " AS " & GetContability.SubEntityTypeColumn.Caption & ", '" & GetSubEntityTypeString(SubEntityType.Extra) & "' AS " & GetContability.SubEntityDescriptionColumn.Caption & ", " & DT_DocumentExtra.TotalIvaColumn.Caption & " AS " & GetContability.OutTotalIvaColumn.Caption & " " & _
+            Query = "SELECT " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "," & DT_DocumentExtra.DocumentNumberColumn.Caption & ", " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdFlowColumn.Caption & ", " & DT_DocumentExtra.IsTrashedColumn.Caption & ", " & DataPLAN_SDK.Rules.Common.Contability.Flow.Out & " AS " & GetContability.IdFlowColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "&' - '&" & DT_DocumentExtra.DocumentNumberColumn.Caption & "&' - '&" & DT_DocumentExtra.PeopleNameColumn.Caption & " AS " & GetContability.EntityInfoColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityName & "' AS " & GetContability.EntityNameColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityDescription & "' AS " & GetContability.EntityDescriptionColumn.Caption & ", " & SubEntityType.Extra & " AS " & GetContability.SubEntityTypeColumn.Caption & ", '" & GetSubEntityTypeString(SubEntityType.Extra) & "' AS " & GetContability.SubEntityDescriptionColumn.Caption & ", " & DT_DocumentExtra.TotalIvaColumn.Caption & " AS " & GetContability.OutTotalIvaColumn.Caption & " " & _
                     "FROM " & DT_DocumentExtra.TableName & " " & _
-                    "WHERE " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdFlowColumn.Caption & "=" & 2 & " AND " & Condition & " " & _
+                    "WHERE " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdFlowColumn.Caption & "=" & DataPLAN_SDK.Rules.Common.Contability.Flow.Out & " AND " & Condition & " " & _
                     "ORDER By " & DT_DocumentExtra.DocumentDateColumn.Caption & "," & DT_DocumentExtra.DocumentNumberColumn.Caption
 
             GetContability.Merge(cmdSelect(GetContability, Query, CommandConnection))
@@ -899,7 +899,7 @@ Partial Public Module DocumentExtra
 
             '------------ CONDIZIONE ----------------
             'flow
-            If filter.IdFlow <> 0 Then
+            If filter.IdFlow <> DataPLAN_SDK.Rules.Common.Contability.Flow.All Then
                 Condition &= " AND " & DT_DocumentExtra.IdFlowColumn.Caption & "=" & filter.IdFlow
             End If
 
@@ -915,9 +915,9 @@ Partial Public Module DocumentExtra
             '-------------------------------------------------------------
             '-------------------------------------------------------------
             'ENTRATE
-            Query = "SELECT " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "," & DT_DocumentExtra.DocumentNumberColumn.Caption & ", " & DT_DocumentExtra.IsTrashedColumn.Caption & ", " & 1 & " AS " & DT_ContabilityFirstNoteDocument.IdFlowColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "&' - '&" & DT_DocumentExtra.DocumentNumberColumn.Caption & "&' - '&" & DT_DocumentExtra.PeopleNameColumn.Caption & " AS " & DT_ContabilityFirstNoteDocument.EntityInfoColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityName & "' AS " & DT_ContabilityFirstNoteDocument.EntityNameColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityDescription & "' AS " & DT_ContabilityFirstNoteDocument.EntityDescriptionColumn.Caption & ", " & 0 & " AS " & DT_ContabilityFirstNoteDocument.SubEntityTypeColumn.Caption & ", '" & GetSubEntityTypeString(SubEntityType.Extra) & "' AS " & DT_ContabilityFirstNoteDocument.SubEntityDescriptionColumn.Caption & ", (" & DT_DocumentExtra.TotalIvaColumn.Caption & "/1.2) AS " & DT_ContabilityFirstNoteDocument.InTaxableColumn.Caption & ", " & DT_DocumentExtra.TotalIvaColumn.Caption & "-(" & DT_DocumentExtra.TotalIvaColumn.Caption & "/1.2) AS " & DT_ContabilityFirstNoteDocument.InTaxColumn.Caption & " " & _
+            Query = "SELECT " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "," & DT_DocumentExtra.DocumentNumberColumn.Caption & ", " & DT_DocumentExtra.IsTrashedColumn.Caption & ", " & DataPLAN_SDK.Rules.Common.Contability.Flow.In & " AS " & DT_ContabilityFirstNoteDocument.IdFlowColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "&' - '&" & DT_DocumentExtra.DocumentNumberColumn.Caption & "&' - '&" & DT_DocumentExtra.PeopleNameColumn.Caption & " AS " & DT_ContabilityFirstNoteDocument.EntityInfoColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityName & "' AS " & DT_ContabilityFirstNoteDocument.EntityNameColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityDescription & "' AS " & DT_ContabilityFirstNoteDocument.EntityDescriptionColumn.Caption & ", " & SubEntityType.Extra & " AS " & DT_ContabilityFirstNoteDocument.SubEntityTypeColumn.Caption & ", '" & GetSubEntityTypeString(SubEntityType.Extra) & "' AS " & DT_ContabilityFirstNoteDocument.SubEntityDescriptionColumn.Caption & ", (" & DT_DocumentExtra.TotalIvaColumn.Caption & "/1.2) AS " & DT_ContabilityFirstNoteDocument.InTaxableColumn.Caption & ", " & DT_DocumentExtra.TotalIvaColumn.Caption & "-(" & DT_DocumentExtra.TotalIvaColumn.Caption & "/1.2) AS " & DT_ContabilityFirstNoteDocument.InTaxColumn.Caption & " " & _
             "FROM " & DT_DocumentExtra.TableName & " " & _
-            "WHERE " & DT_DocumentExtra.IdFlowColumn.Caption & "=" & 1 & " AND " & Condition & " " & _
+            "WHERE " & DT_DocumentExtra.IdFlowColumn.Caption & "=" & DataPLAN_SDK.Rules.Common.Contability.Flow.In & " AND " & Condition & " " & _
             "ORDER By " & DT_DocumentExtra.DocumentDateColumn.Caption & "," & DT_DocumentExtra.DocumentNumberColumn.Caption
 
             ' Totals are treated as including tax at 20%: taxable is total / 1.2 and tax is the
@@ -927,9 +927,9 @@ Partial Public Module DocumentExtra
             '-------------------------------------------------------------
             '-------------------------------------------------------------
             'USCITE
-            Query = "SELECT " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "," & DT_DocumentExtra.DocumentNumberColumn.Caption & ", " & DT_DocumentExtra.IsTrashedColumn.Caption & ", " & 2 & " AS " & DT_ContabilityFirstNoteDocument.IdFlowColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "&' - '&" & DT_DocumentExtra.DocumentNumberColumn.Caption & "&' - '&" & DT_DocumentExtra.PeopleNameColumn.Caption & " AS " & DT_ContabilityFirstNoteDocument.EntityInfoColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityName & "' AS " & DT_ContabilityFirstNoteDocument.EntityNameColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityDescription & "' AS " & DT_ContabilityFirstNoteDocument.EntityDescriptionColumn.Caption & ", " & 0 & " AS " & DT_ContabilityFirstNoteDocument.SubEntityTypeColumn.Caption & ", '" & GetSubEntityTypeString(SubEntityType.Extra) & "' AS " & DT_ContabilityFirstNoteDocument.SubEntityDescriptionColumn.Caption & ", (" & DT_DocumentExtra.TotalIvaColumn.Caption & "/1.2) AS " & DT_ContabilityFirstNoteDocument.OutTaxableColumn.Caption & ", " & DT_DocumentExtra.TotalIvaColumn.Caption & "-(" & DT_DocumentExtra.TotalIvaColumn.Caption & "/1.2) AS " & DT_ContabilityFirstNoteDocument.OutTaxColumn.Caption & " " & _
+            Query = "SELECT " & DT_DocumentExtra.TableName & "." & DT_DocumentExtra.IdColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "," & DT_DocumentExtra.DocumentNumberColumn.Caption & ", " & DT_DocumentExtra.IsTrashedColumn.Caption & ", " & DataPLAN_SDK.Rules.Common.Contability.Flow.Out & " AS " & DT_ContabilityFirstNoteDocument.IdFlowColumn.Caption & ", " & DT_DocumentExtra.DocumentDateColumn.Caption & "&' - '&" & DT_DocumentExtra.DocumentNumberColumn.Caption & "&' - '&" & DT_DocumentExtra.PeopleNameColumn.Caption & " AS " & DT_ContabilityFirstNoteDocument.EntityInfoColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityName & "' AS " & DT_ContabilityFirstNoteDocument.EntityNameColumn.Caption & ", '" & ContabilityLibrary.Rules.Setting.Common.EntityDescription & "' AS " & DT_ContabilityFirstNoteDocument.EntityDescriptionColumn.Caption & ", " & SubEntityType.Extra & " AS " & DT_ContabilityFirstNoteDocument.SubEntityTypeColumn.Caption & ", '" & GetSubEntityTypeString(SubEntityType.Extra) & "' AS " & DT_ContabilityFirstNoteDocument.SubEntityDescriptionColumn.Caption & ", (" & DT_DocumentExtra.TotalIvaColumn.Caption & "/1.2) AS " & DT_ContabilityFirstNoteDocument.OutTaxableColumn.Caption & ", " & DT_DocumentExtra.TotalIvaColumn.Caption & "-(" & DT_DocumentExtra.TotalIvaColumn.Caption & "/1.2) AS " & DT_ContabilityFirstNoteDocument.OutTaxColumn.Caption & " " & _
             "FROM " & DT_DocumentExtra.TableName & " " & _
-            "WHERE " & DT_DocumentExtra.IdFlowColumn.Caption & "=" & 2 & " AND " & Condition & " " & _
+            "WHERE " & DT_DocumentExtra.IdFlowColumn.Caption & "=" & DataPLAN_SDK.Rules.Common.Contability.Flow.Out & " AND " & Condition & " " & _
             "ORDER By " & DT_DocumentExtra.DocumentDateColumn.Caption & "," & DT_DocumentExtra.DocumentNumberColumn.Caption
 
             ' The same split is applied to flow 2, into the Out columns.

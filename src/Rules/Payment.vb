@@ -1026,10 +1026,10 @@ Namespace Rules
                 '~~~~~~~~~~~~~~~~~~~~~~~ OUT CASH ~~~~~~~~~~~~~~~~~~~~~~~
                 Dim fromToCondition As String = String.Empty
 
-                ' A flow of 0 takes both flows. The date bounds below are applied to the payment
+                ' Flow.All takes both flows. The date bounds below are applied to the payment
                 ' date. Each part of fromToCondition begins with " AND " so it can follow any of
                 ' the fixed WHERE clauses.
-                If filter.IdFlow <> 0 Then
+                If filter.IdFlow <> Contability.Flow.All Then
                     fromToCondition &= " AND " & DT_Payment.IdFlowColumn.Caption & "=" & filter.IdFlow
                 End If
 

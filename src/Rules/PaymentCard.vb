@@ -43,9 +43,9 @@ Namespace Rules
                 Row.IdBank = CInt(DTCard.Rows.Item(0).Item(DTCard.IdBankColumn.Caption))
                 Row.IdCard = 0
                 Row.IdDocument = 0
-                Row.IdFlow = 2
+                Row.IdFlow = DataPLAN_SDK.Rules.Common.Contability.Flow.Out
                 Row.IdPayment = 0
-                Row.IdPaymentType = 4
+                Row.IdPaymentType = Payment.PaymentType.CARD
                 ' The amount is the total of card payments since the previous closing, computed
                 ' inside the same transaction.
                 Row.Import = GetCloseImport(CInt(DT.Rows.Item(0).Item(DT.IdCardColumn)), CDate(DT.Rows.Item(0).Item(DT.DateClosedColumn)), CommandConnection)

@@ -46,7 +46,7 @@ Public Class frmContability
         'impostazione di default per la ricerca
         m_Filter.DocumentDateFrom = New Date(Today.Year, 1, 1)
         m_Filter.DocumentDateTo = New Date(Today.Year, 12, 31)
-        m_Filter.IdFlow = 0
+        m_Filter.IdFlow = DataPLAN_SDK.Rules.Common.Contability.Flow.All
 
 
         ' Offers eleven years, from five before to five after the current year.
@@ -130,7 +130,7 @@ Public Class frmContability
             ' balance 200 and an expense row with balance 50 give a balance of 150.
             For Each documentRow As DataPLAN_SDK.Data.Common.ContabilityDocumentRow In dt
                 Select Case documentRow.IdFlow
-                    Case 1
+                    Case DataPLAN_SDK.Rules.Common.Contability.Flow.In
                         If Not documentRow.IsInTotalIvaNull Then
                             inTotal += documentRow.InTotalIva
                         End If
@@ -140,7 +140,7 @@ Public Class frmContability
                         If Not documentRow.IsBalanceTotalIvaNull Then
                             balanceTotal += documentRow.BalanceTotalIva
                         End If
-                    Case 2
+                    Case DataPLAN_SDK.Rules.Common.Contability.Flow.Out
                         If Not documentRow.IsOutTotalIvaNull Then
                             outTotal += documentRow.OutTotalIva
                         End If

@@ -87,7 +87,7 @@ Public Class frmDocumentExtra_Single
 
         txtNumber.Text = If(row.IsDocumentNumberNull, "", row.DocumentNumber)
         dtpDate.Value = row.DocumentDate
-        cmbFlow.SelectedIndex = If(Not row.IsIdFlowNull AndAlso row.IdFlow = 2, 1, 0)
+        cmbFlow.SelectedIndex = If(Not row.IsIdFlowNull AndAlso row.IdFlow = DataPLAN_SDK.Rules.Common.Contability.Flow.Out, 1, 0)
         txtPeople.Text = If(row.IsPeopleNameNull, "", row.PeopleName)
         txtReference.Text = If(row.IsReferenceNull, "", row.Reference)
         txtTotal.Value = If(row.IsTotalIvaNull, 0, row.TotalIva)

@@ -62,7 +62,7 @@ Public Class frmFirstNote
         ' day 1 and DocumentDateTo is day 30.
         m_Filter.DocumentDateFrom = New Date(Today.Year, Today.Month, 1)
         m_Filter.DocumentDateTo = New Date(Today.Year, Today.Month, Date.DaysInMonth(Today.Year, Today.Month))
-        m_Filter.IdFlow = 0
+        m_Filter.IdFlow = DataPLAN_SDK.Rules.Common.Contability.Flow.All
 
         ' Imposta il mese corrente
         cmbMonth.SelectedIndex = Today.Month - 1

@@ -44,7 +44,7 @@ Public Class frmPayment
         m_Filter.DocumentDateTo = New DateTime(Today.Year, 12, 31)
 
         'TEMPLATE: Imposta eventuali filtri di partenza applicati alla lista (es. Stato="Attivo")
-        m_Filter.IdFlow = 0
+        m_Filter.IdFlow = Flow.All
 
         'Carica il combo di ricerca anno
         For Year As Int16 = (Today.Year - 5) To (Today.Year + 5)

@@ -215,9 +215,9 @@ Public Class frmPaymentSmear
         Try
             Dim dt As New ContabilityLibrary.Data.Payment.PaymentTypeDataTable
             Select Case Me.cmbFlow.SelectedIndex + 1
-                Case 1 'Entrata
+                Case DataPLAN_SDK.Rules.Common.Contability.Flow.In 'Entrata
                     dt = Rules.Payment.GetPaymentType(Rules.Payment.PaymentProfileType.IN)
-                Case 2 'Uscita
+                Case DataPLAN_SDK.Rules.Common.Contability.Flow.Out 'Uscita
                     dt = Rules.Payment.GetPaymentType(Rules.Payment.PaymentProfileType.OUT)
             End Select
             Me.cmbPaymentType.DisplayMember = dt.NameColumn.Caption
@@ -234,7 +234,7 @@ Public Class frmPaymentSmear
             Dim enableBank As Boolean = False
             Dim enableCard As Boolean = False
             Select Case Me.cmbFlow.SelectedIndex + 1
-                Case 1
+                Case DataPLAN_SDK.Rules.Common.Contability.Flow.In
                     ' For incoming payments, transfer and card both enable the bank. The card
                     ' combo is only enabled for outgoing card payments.
                     Select Case Me.cmbPaymentType.SelectedValue
@@ -244,7 +244,7 @@ Public Class frmPaymentSmear
                             enableBank = True
                     End Select
 
-                Case 2
+                Case DataPLAN_SDK.Rules.Common.Contability.Flow.Out
                     Select Case Me.cmbPaymentType.SelectedValue
                         Case Rules.Payment.PaymentType.EMISSION, _
                              Rules.Payment.PaymentType.TRANSFER, _
