@@ -41,7 +41,7 @@ Public Class TabPageOptions
 
         m_btnCard.Anchor = AnchorStyles.Left
         m_btnCard.Text = "..."
-        m_btnCard.Width = "30"
+        m_btnCard.Width = 30
         m_btnCard.UseVisualStyleBackColor = True
         m_tbl.Controls.Add(m_btnCard, 1, m_tbl.RowCount)
         m_tbl.RowCount += 1
@@ -64,7 +64,7 @@ Public Class TabPageOptions
 
         m_btnCash.Anchor = AnchorStyles.Left
         m_btnCash.Text = "..."
-        m_btnCash.Width = "30"
+        m_btnCash.Width = 30
         m_btnCash.UseVisualStyleBackColor = True
         m_tbl.Controls.Add(m_btnCash, 1, m_tbl.RowCount)
         m_tbl.RowCount += 1

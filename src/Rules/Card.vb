@@ -190,7 +190,6 @@ Public Module Card
 
         Dim DT As Data.Payment.CardDataTable
         Dim DTT As Data.Payment.CardDataTable
-        Dim Query As String
 
         Try
             If IsNothing(CommandConnection) Then
@@ -199,7 +198,6 @@ Public Module Card
             End If
 
             DTT = New Data.Payment.CardDataTable
-            Query = "SELECT * FROM " + DTT.TableName
             ' Delegates to GetList on the same connection. A missing Id yields an empty table
             ' rather than an error.
             DT = GetList(" WHERE " & DTT.IdColumn.Caption & " = " & Id, CommandConnection)

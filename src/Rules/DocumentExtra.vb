@@ -818,8 +818,6 @@ Partial Public Module DocumentExtra
             GetContability.Merge(cmdSelect(GetContability, Query, CommandConnection))
             xPlanToolkit.Common.DataTable.Utility.FillImage(GetContability, GetContability.ImageColumn.Caption, My.Resources.Resources.Document)
 
-            Dim SearchFilter_Payment As New Payment.SearchFilter
-
             ' All payments are read once, through their own call without this connection. They are
             ' matched in memory below by document id, flow, entity name and sub-entity type.
             Dim DT_Payment As Data.Payment.PaymentDataTable = Payment.GetList(New Payment.SearchFilter, Nothing)
@@ -839,11 +837,6 @@ Partial Public Module DocumentExtra
                 If DR.IsOutTotalIvaNull Then
                     DR.OutTotalIva = 0
                 End If
-
-                SearchFilter_Payment.IdDocument = DR.Id
-                SearchFilter_Payment.IdFlow = DR.IdFlow
-                SearchFilter_Payment.EntityName = DR.EntityName
-                SearchFilter_Payment.SubEntityType = DR.SubEntityType
 
                 PaymentRows = DT_Payment.Select(DT_Payment.IdDocumentColumn.Caption & "=" & DR.Id & " AND " & DT_Payment.IdFlowColumn.Caption & "=" & DR.IdFlow & " AND " & DT_Payment.EntityNameColumn.Caption & "='" & DR.EntityName & "' AND " & DT_Payment.SubEntityTypeColumn.Caption & "=" & DR.SubEntityType)
                 ' The total is reset per document before its payments are added.

@@ -141,7 +141,7 @@ Public Class frmAccount
 
                         Dim filter As New DataPLAN_SDK.Rules.Common.Contability.SearchFilter
                         filter.IdPeople = node.Tag
-                        filter.IdFlow = CInt(DataPLAN_SDK.Rules.Common.Contability.Flow.All)
+                        filter.IdFlow = DataPLAN_SDK.Rules.Common.Contability.Flow.All
                         ' Covers the whole year: 2024 gives 1/1/2024 to 31/12/2024. txtYear's
                         ' range of 1900 to 9999 keeps both dates valid.
                         filter.DocumentDateFrom = New Date(CInt(Me.txtYear.Value), 1, 1)

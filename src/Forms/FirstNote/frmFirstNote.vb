@@ -136,7 +136,6 @@ Public Class frmFirstNote
             ' rather than staying at the same position.
             If Me.DGW.RowCount > 0 Then Me.DGW.Rows(RowIndex).Selected = True
             DGW.Sort(DGW_DocumentDateColumn, System.ComponentModel.ListSortDirection.Ascending)
-            Dim date_ As Date = m_Filter.DocumentDateFrom
             lblRowCount.Text = "Trovati: " & DGW.RowCount
         Catch ex As Exception
             xPlanToolkit.Windows.Form.MessageBox.Dialog.Show(ex)

@@ -93,7 +93,7 @@ Public Class frmPaymentSmear
                 Dim SearchFilter As New DataPLAN_SDK.Rules.Common.Contability.SearchFilter
                 SearchFilter.IdPeople = CStr(Me.cmbIdPeople.SelectedValue)
                 SearchFilter.PeopleEntityName = CStr(Me.cmbPeopleEntityName.SelectedValue)
-                SearchFilter.IdFlow = CStr(Me.cmbFlow.SelectedIndex + 1)
+                SearchFilter.IdFlow = Me.cmbFlow.SelectedIndex + 1
 
                 'get tabella risultati e inizializzo la variabile che indica il saldo "stampato"
                 Dim dt As DataPLAN_SDK.Data.Common.ContabilityDocumentDataTable = Rules.Document.ContabilityDocumentGetList(SearchFilter)
