@@ -709,7 +709,7 @@ Partial Public Module DocumentExtra
             Dim DR_Deadline As DataPLAN_SDK.Data.Common.DeadlineRow
             Dim SearchFilter As New DataPLAN_SDK.Rules.Common.Contability.SearchFilter
 
-            ' All asks GetContability for documents of both flows.
+            ' Flow.All asks GetContability for documents of both flows.
             SearchFilter.IdFlow = DataPLAN_SDK.Rules.Common.Contability.Flow.All
 
             For Each DR As DataPLAN_SDK.Data.Common.ContabilityDocumentRow In Rules.DocumentExtra.GetContability(SearchFilter, CommandConnection)
